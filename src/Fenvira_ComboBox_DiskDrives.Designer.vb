@@ -1,0 +1,36 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Fenvira_ComboBox_DiskDrives
+    Inherits System.Windows.Forms.ComboBox
+
+    'Sostituisce Dispose per pulire l'elenco dei componenti .
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de componentes
+    Private components As System.ComponentModel.IContainer
+
+    'Nota: el Diseñador de componentes requiere el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de componentes.
+    'No lo modifique con el editor de código.
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Fenvira_ComboBox_DiskDrives))
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+
+    End Sub
+
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Inherits only Object and declares no members.
+''' </summary>
+Public Class Fenvira_ImageList
+End Class

@@ -1,0 +1,83 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' List box that changes its background colour on Enter and Leave when the colour feature is on.
+''' </summary>
+Public Class Fenvira_ListBox
+    Inherits System.Windows.Forms.ListBox
+
+#Region " FEATURES DE L'AFFICHAGE EN COURS "
+    '    > Gestion de la couleur de la zone de combo lorsque le controle recoit le focus
+    'Couleur du controle lorsqu'il est actif
+    <Description("The color to display the control when the user activate it")> _
+    <Category("Fenvira Extensions")> _
+    Public Property Fenvira_ActiveControlColor() As Color
+        Get
+            Return m_ActiveControlColor
+        End Get
+        Set(ByVal Value As Color)
+            ' Takes effect at the next Enter; the current BackColor is not changed here.
+            m_ActiveControlColor = Value
+        End Set
+    End Property
+
+    'Couleur du contrôle lorsqu'il n'est pas actif
+    <Description("The color to display the control when the user deactivate it")> _
+    <Category("Fenvira Extensions")> _
+    Public Property Fenvira_NotActiveControlColor() As Color
+        Get
+            Return m_NotActiveControlColor
+        End Get
+        Set(ByVal Value As Color)
+            m_NotActiveControlColor = Value
+        End Set
+    End Property
+
+    'Changer la couleur de la zone de combo lorsque le controle recoit le focus
+    <Description("If true, the properties Fenvira_ActiveControlColor and Fenvira_NotActiveControlColor are active")> _
+    <Category("Fenvira Extensions")> _
+    <DefaultValue(False)> _
+    Public Property Fenvira_ActiveControlColorEnable() As Boolean
+        Get
+            Return m_ActiveControlColorEnable
+        End Get
+        Set(ByVal Value As Boolean)
+            m_ActiveControlColorEnable = Value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The enable flag starts True, so focus colouring is on for a new list unless switched off.
+    ''' </summary>
+    Dim m_ActiveControlColor As Color = Color.LightYellow
+    Dim m_NotActiveControlColor As Color = SystemColors.Window
+    Dim m_ActiveControlColorEnable As Boolean = True
+
+    ''' <summary>
+    ''' Only sets BackColor; when the feature is off, the last colour stays.
+    ''' </summary>
+    Private Sub Fenvira_ActiveControlColor_Paint()
+        If m_ActiveControlColorEnable = True Then
+            Me.BackColor = Fenvira_ActiveControlColor
+        End If
+    End Sub
+    Private Sub Fenvira_NotActiveControlColor_Paint()
+        If m_ActiveControlColorEnable = True Then
+            Me.BackColor = Fenvira_NotActiveControlColor
+        End If
+    End Sub
+#End Region
+
+#Region " REACTIONS AUX EVÈNEMENTS "
+    ''' <summary>
+    ''' Enter and Leave follow the form's active control, from keyboard or mouse alike.
+    ''' </summary>
+    Private Sub Fenvira_ListBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Enter
+        Fenvira_ActiveControlColor_Paint()
+    End Sub
+    Private Sub Fenvira_ListBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
+        Fenvira_NotActiveControlColor_Paint()
+    End Sub
+#End Region
+
+End Class
