@@ -16,6 +16,15 @@ Module MainModule
     Public ToolTip1 As New ToolTip
 
     ''' <summary>
+    ''' Starts the program: sets the application's folder and settings and runs the main window.
+    ''' </summary>
+    Public Sub Main()
+        ApplicationPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
+        ApplicationSettings = New Fenvira_Settings
+        Application.Run(New frmMain)
+    End Sub
+
+    ''' <summary>
     ''' Starts as English. It is read on every GetText call, so changing it affects only text
     ''' fetched afterwards.
     ''' </summary>

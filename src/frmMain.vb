@@ -1,0 +1,78 @@
+Public Class frmMain
+
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Me.Text = CurrentVersion
+            SetMenuTexts()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets the menu texts in the current language.
+    ''' </summary>
+    Private Sub SetMenuTexts()
+        mnuTools.Text = GetText("Tools", "Εργαλεία")
+        mnuCanIGuessYourNumber.Text = GetText("Can I find your number?", "Μπορώ να βρω τον αριθμό σου;")
+        mnuSoftwareRemover.Text = GetText("Software Remover", "Κατάργηση εφαρμογών")
+        mnuWebPagePhotographer.Text = GetText("Web Page Photographer", "Φωτογράφος ιστοσελίδων")
+        mnuEnglishGreekDictionary.Text = GetText("English-Greek dictionary", "Αγγλοελληνικό λεξικό")
+        mnuLanguage.Text = GetText("Language", "Γλώσσα")
+    End Sub
+
+    Private Sub mnuCanIGuessYourNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCanIGuessYourNumber.Click
+        Try
+            Dim f As New frmCanIGuessYourNumber
+            f.Show()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuSoftwareRemover_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSoftwareRemover.Click
+        Try
+            Dim f As New frmSoftwareRemover
+            f.Show()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuWebPagePhotographer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWebPagePhotographer.Click
+        Try
+            Dim f As New frmWebPagePhotographer
+            f.Show()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuEnglishGreekDictionary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnglishGreekDictionary.Click
+        Try
+            Dim f As New frmEnglishGreekDictionary
+            f.Show()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuEnglish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnglish.Click
+        Try
+            CurrentLanguageID = English
+            SetMenuTexts()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuGreek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGreek.Click
+        Try
+            CurrentLanguageID = Greek
+            SetMenuTexts()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+End Class
