@@ -311,15 +311,15 @@ Public Class Fenvira_RichTextBox
         End Select
         Dim lenstr As Integer = SearchText.Length
         Do
-            ' Find selects each match, which Fenvira_SelectionBackColor then recolours.
+            ' Each match is selected, and Fenvira_SelectionBackColor then recolours it.
             pos = Find(SearchText, varStart, TheseRichTextBoxFinds)
             If pos > -1 Then
                 'Change color
+                Me.Select(pos, lenstr)
                 Me.Fenvira_SelectionBackColor(BackColor)
             End If
-            ' The next search begins lenstr characters after the previous start, not after the
-            ' match.
-            varStart = varStart + lenstr
+            ' The next search begins after the match.
+            varStart = pos + lenstr
         Loop While pos > -1
         Me.ResumeLayout()
     End Sub
@@ -388,11 +388,12 @@ Public Class Fenvira_RichTextBox
         Do While (searchStart <= i)
             startIndex = Me.Find(searchString, searchStart, endIndex, RichTextBoxFinds.None)
             If startIndex < 0 Then Exit Do
-            ' Find has selected the match, so only that match is replaced.
+            ' The match is selected, so only that match is replaced.
+            Me.Select(startIndex, searchString.Length)
             Me.SelectedText = replaceString
-            ' Shifts the next start by the change in length. Example: replacing "cat" with "tiger"
-            ' at 4 continues from 7.
-            searchStart = startIndex + 1 + (replaceString.Length - searchString.Length)
+            ' The next search begins after the replacement. Example: replacing "cat" with "tiger"
+            ' at 4 continues from 9.
+            searchStart = startIndex + replaceString.Length
             endIndex = Me.TextLength
             ' The text length has changed, so the end and the last match are found again.
             i = Me.Find(searchString, 0, endIndex, RichTextBoxFinds.Reverse)
