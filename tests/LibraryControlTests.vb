@@ -119,10 +119,10 @@ Public Class LibraryControlTests
             f.Show()
             Dim families As String() = FontFamily.Families.Where(Function(ff) ff.IsStyleAvailable(FontStyle.Regular)).Select(Function(ff) ff.Name).ToArray()
             Assert.Equal(families, box.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
-            Dim name As String = families.Last()
+            Dim name As String = families.First(Function(n) n <> box.Font.Name)
             ' The user picks with the mouse: the mouse-up ends the loading phase.
             GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
-            box.SelectedIndex = families.Length - 1
+            box.SelectedIndex = Array.IndexOf(families, name)
             Assert.Equal(name, box.Font.Name)
         End Using
     End Sub
