@@ -18,6 +18,7 @@ Public Class frmMain
         mnuSoftwareRemover.Text = GetText("Software Remover", "Κατάργηση εφαρμογών")
         mnuWebPagePhotographer.Text = GetText("Web Page Photographer", "Φωτογράφος ιστοσελίδων")
         mnuEnglishGreekDictionary.Text = GetText("English-Greek dictionary", "Αγγλοελληνικό λεξικό")
+        mnuUnitsConvert.Text = GetText("Units converter", "Μετατροπέας μονάδων μέτρησης")
         mnuLanguage.Text = GetText("Language", "Γλώσσα")
     End Sub
 
@@ -51,6 +52,15 @@ Public Class frmMain
     Private Sub mnuEnglishGreekDictionary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnglishGreekDictionary.Click
         Try
             Dim f As New frmEnglishGreekDictionary
+            f.Show()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuUnitsConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnitsConvert.Click
+        Try
+            Dim f As New frmUnitsConvert
             f.Show()
         Catch ex As Exception
             HandleException(ex)

@@ -227,10 +227,10 @@ Partial Public Class frmUnitsConvert
 			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "bit", "", 0.125D)
 			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Kilo bit", "Kb", 125)
 			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Byte", "", 1)
-			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Kilobyte", "KB", 0.0009765625D)
-			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Megabyte", "MB", 0.00000095367431640625D)
-			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Gigabyte", "GB", 0.000000000931322574615478D)
-			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Terrabyte", "TB", 0.000000000000909494701772928D)
+			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Kilobyte", "KB", 1024D)
+			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Megabyte", "MB", 1048576D)
+			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Gigabyte", "GB", 1073741824D)
+			LoadUnits(lsvComputerCapacityReport, cboComputerCapacityUnit, "Terrabyte", "TB", 1099511627776D)
 		Catch ex As Exception
 			HandleException(ex)
 		End Try

@@ -68,7 +68,7 @@ Partial Public Class frmUnitsConvert
             LoadUnits(lsvForcePerLengthReport, cboForcePerLengthUnit, _
             "Kilonewton per feet", "kN/ft", 3280.83989501312D)
             LoadUnits(lsvForcePerLengthReport, cboForcePerLengthUnit, _
-            "Kilonewton per inch", "kN/in", 393700.787401575D)
+            "Kilonewton per inch", "kN/in", 39370.0787401575D)
             LoadUnits(lsvForcePerLengthReport, cboForcePerLengthUnit, _
             "Kilonewton per yard", "kN/yd", 1093.61329833771D)
 

@@ -225,7 +225,7 @@ Partial Public Class frmUnitsConvert
 
 	End Sub
 
-	Private Sub frmUnitsConvert_Load(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub frmUnitsConvert_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
 		Try
 			tabWeight.Text = GetText("Weight", "Βάρος")
