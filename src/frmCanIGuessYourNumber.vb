@@ -19,10 +19,10 @@ Public Class frmCanIGuessYourNumber
             lblSubtitle.Text = GetText("You must select a number from 1 to 100 and the program is going to guess it. " & _
                                       "The application is going to display 7 sets of numbers and you have to click the " & _
                                       "button I SEE IT if you can see your number or the button I CAN NOT SEE IT if you " & _
-                                      "can see it.", "Πρέπει να επιλέξεις ένα αριθμό από το 1 μέχρι το 100 και το " & _
+                                      "can not see it.", "Πρέπει να επιλέξεις ένα αριθμό από το 1 μέχρι το 100 και το " & _
                                       "πρόγραμμα θα προσπαθήσει να το βρει. Το πρόγραμμα θα εμφανίσει 7 ομάδες " & _
                                       "αριθμών και θα πρέπει να πατήσεις στο κουμπί ΤΟ ΒΛΕΠΩ αν μπορείς να δεις τον " & _
-                                      "αριθμό ή το κουμπί ΔΕΝ ΜΠΟΡΩ ΝΑ ΤΟ ΔΩ αν τον βλέπεις.")
+                                      "αριθμό ή το κουμπί ΔΕΝ ΜΠΟΡΩ ΝΑ ΤΟ ΔΩ αν δεν τον βλέπεις.")
 
             ' CreateLabel must run before ClearLabel, which dereferences every Lbl entry.
             CreateLabel()
