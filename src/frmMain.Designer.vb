@@ -28,6 +28,7 @@ Partial Class frmMain
         Me.mnuSoftwareRemover = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuWebPagePhotographer = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEnglishGreekDictionary = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPeriodicTable = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuLanguage = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEnglish = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuGreek = New System.Windows.Forms.ToolStripMenuItem
@@ -44,7 +45,7 @@ Partial Class frmMain
         '
         'mnuTools
         '
-        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCanIGuessYourNumber, Me.mnuSoftwareRemover, Me.mnuWebPagePhotographer, Me.mnuEnglishGreekDictionary})
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCanIGuessYourNumber, Me.mnuSoftwareRemover, Me.mnuWebPagePhotographer, Me.mnuEnglishGreekDictionary, Me.mnuPeriodicTable})
         Me.mnuTools.Name = "mnuTools"
         Me.mnuTools.Text = "Tools"
         '
@@ -63,6 +64,10 @@ Partial Class frmMain
         'mnuEnglishGreekDictionary
         '
         Me.mnuEnglishGreekDictionary.Name = "mnuEnglishGreekDictionary"
+        '
+        'mnuPeriodicTable
+        '
+        Me.mnuPeriodicTable.Name = "mnuPeriodicTable"
         '
         'mnuLanguage
         '
@@ -100,6 +105,7 @@ Partial Class frmMain
     Friend WithEvents mnuSoftwareRemover As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuWebPagePhotographer As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnglishGreekDictionary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPeriodicTable As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuLanguage As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnglish As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuGreek As System.Windows.Forms.ToolStripMenuItem

@@ -18,6 +18,7 @@ Public Class frmMain
         mnuSoftwareRemover.Text = GetText("Software Remover", "Κατάργηση εφαρμογών")
         mnuWebPagePhotographer.Text = GetText("Web Page Photographer", "Φωτογράφος ιστοσελίδων")
         mnuEnglishGreekDictionary.Text = GetText("English-Greek dictionary", "Αγγλοελληνικό λεξικό")
+        mnuPeriodicTable.Text = GetText("Periodic Table Of The Elements", "Περιοδικός Πίνακας Χημικών Στοιχείων")
         mnuLanguage.Text = GetText("Language", "Γλώσσα")
     End Sub
 
@@ -51,6 +52,15 @@ Public Class frmMain
     Private Sub mnuEnglishGreekDictionary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnglishGreekDictionary.Click
         Try
             Dim f As New frmEnglishGreekDictionary
+            f.Show()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuPeriodicTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPeriodicTable.Click
+        Try
+            Dim f As New frmPeriodicTableOfTheElements
             f.Show()
         Catch ex As Exception
             HandleException(ex)

@@ -288,6 +288,37 @@ Partial Public Class frmPeriodicTableOfTheElements
         ''' </summary>
         Private DataStore(,) As Object = New Object(118, 1) {}
 
+        ''' <summary>
+        ''' Fills EInfo(0 to 3) with the element's atomic number, name, symbol and electron
+        ''' configuration, and EColor(1 to 3) with its density (g/cm³), melting and boiling points
+        ''' (kelvin), or the text "N/A" where a value is not known. On the first call the rows of
+        ''' Elements.txt are read into DataStore: column 0 holds a row's texts, column 1 its values.
+        ''' </summary>
+        Public Sub GetList_EData(ByVal EInfo() As Object, ByVal EColor() As Object, ByVal Number As Integer)
+            If DataStore(Number, 0) Is Nothing Then
+                For Each Row As String In System.IO.File.ReadAllLines(System.IO.Path.Combine(ApplicationPath, "Elements.txt"))
+                    Dim Fields() As String = Row.Split(ControlChars.Tab)
+                    Dim Values(3) As Object
+                    For I As Integer = 1 To 3
+                        Dim Value As Double
+                        If Double.TryParse(Fields(3 + I), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Value) Then
+                            Values(I) = Value
+                        Else
+                            Values(I) = Fields(3 + I)
+                        End If
+                    Next
+                    DataStore(CInt(Fields(0)), 0) = Fields
+                    DataStore(CInt(Fields(0)), 1) = Values
+                Next
+            End If
+            For I As Integer = 0 To 3
+                EInfo(I) = DataStore(Number, 0)(I)
+            Next
+            For I As Integer = 1 To 3
+                EColor(I) = DataStore(Number, 1)(I)
+            Next
+        End Sub
+
     End Class
 
     Private Function NumCheck(ByVal theVar As Double) As Boolean

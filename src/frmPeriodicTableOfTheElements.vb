@@ -54,7 +54,7 @@ Partial Public Class frmPeriodicTableOfTheElements
 
 #Region "Periodic Table Of The Elements"
 
-    Private Sub frmPeriodicTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPeriodicTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             Me.Text = GetText("Periodic Table Of The Elements", "Περιοδικός Πίνακας Χημικών Στοιχείων")
@@ -156,7 +156,7 @@ Partial Public Class frmPeriodicTableOfTheElements
 
     End Sub
 
-    Private Sub PT_txtScroll_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PT_txtScroll_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PT_txtScroll.TextChanged
 
         Try
 
