@@ -29,6 +29,7 @@ Partial Class frmMain
         Me.mnuWebPagePhotographer = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEnglishGreekDictionary = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUnitsConvert = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPeriodicTable = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuLanguage = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEnglish = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuGreek = New System.Windows.Forms.ToolStripMenuItem
@@ -45,7 +46,7 @@ Partial Class frmMain
         '
         'mnuTools
         '
-        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCanIGuessYourNumber, Me.mnuSoftwareRemover, Me.mnuWebPagePhotographer, Me.mnuEnglishGreekDictionary, Me.mnuUnitsConvert})
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCanIGuessYourNumber, Me.mnuSoftwareRemover, Me.mnuWebPagePhotographer, Me.mnuEnglishGreekDictionary, Me.mnuUnitsConvert, Me.mnuPeriodicTable})
         Me.mnuTools.Name = "mnuTools"
         Me.mnuTools.Text = "Tools"
         '
@@ -68,6 +69,9 @@ Partial Class frmMain
         'mnuUnitsConvert
         '
         Me.mnuUnitsConvert.Name = "mnuUnitsConvert"
+        'mnuPeriodicTable
+        '
+        Me.mnuPeriodicTable.Name = "mnuPeriodicTable"
         '
         'mnuLanguage
         '
@@ -106,6 +110,7 @@ Partial Class frmMain
     Friend WithEvents mnuWebPagePhotographer As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnglishGreekDictionary As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUnitsConvert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPeriodicTable As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuLanguage As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnglish As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuGreek As System.Windows.Forms.ToolStripMenuItem

@@ -19,6 +19,7 @@ Public Class frmMain
         mnuWebPagePhotographer.Text = GetText("Web Page Photographer", "Φωτογράφος ιστοσελίδων")
         mnuEnglishGreekDictionary.Text = GetText("English-Greek dictionary", "Αγγλοελληνικό λεξικό")
         mnuUnitsConvert.Text = GetText("Units converter", "Μετατροπέας μονάδων μέτρησης")
+        mnuPeriodicTable.Text = GetText("Periodic Table Of The Elements", "Περιοδικός Πίνακας Χημικών Στοιχείων")
         mnuLanguage.Text = GetText("Language", "Γλώσσα")
     End Sub
 
@@ -61,6 +62,15 @@ Public Class frmMain
     Private Sub mnuUnitsConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnitsConvert.Click
         Try
             Dim f As New frmUnitsConvert
+            f.Show()
+        Catch ex As Exception
+            HandleException(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuPeriodicTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPeriodicTable.Click
+        Try
+            Dim f As New frmPeriodicTableOfTheElements
             f.Show()
         Catch ex As Exception
             HandleException(ex)
