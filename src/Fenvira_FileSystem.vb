@@ -127,11 +127,15 @@ Public Class Fenvira_FileSystem
     ''' <param name="DirectoryToSynchronize">Direcotry to be synchronized</param>
     Public Sub Fenvira_Synchronization_DirectorySynchronize(ByVal SourceDirectory As String, ByVal DirectoryToSynchronize As String)
 
+        '1 create the target directory if missing
+        Directory.CreateDirectory(DirectoryToSynchronize)
+
         '2 copy directorys
         Fenvira_Synchronization_DirSync(SourceDirectory, DirectoryToSynchronize)
 
-        '3 delete directories of des
+        '3 delete directories of des, then the files of its root
         Fenvira_Synchronization_DelDes(SourceDirectory, DirectoryToSynchronize)
+        Fenvira_Synchronization_DelFile(SourceDirectory, DirectoryToSynchronize, DirectoryToSynchronize)
 
         ' This is reached only if both the copy and delete passes finish without an exception.
         RaiseEvent Fenvira_Synchronization_Completed()

@@ -7,6 +7,11 @@ Imports System.Drawing.Text
 Public Class Fenvira_Fonts
 
     ''' <summary>
+    ''' The collections of the fonts loaded from files, kept so that each returned Font lives on.
+    ''' </summary>
+    Private my_fontcolls As New List(Of PrivateFontCollection)
+
+    ''' <summary>
     ''' Get a collection containing all fonts available on the system.
     ''' </summary>
     ''' <returns>A collection object containing all fonts are available on the system</returns>
@@ -52,6 +57,7 @@ Public Class Fenvira_Fonts
 
         'adding the file to the font collection
         my_fontcoll.AddFontFile(FileName)
+        my_fontcolls.Add(my_fontcoll)
 
         'getting the first family from the collection 
         fnm = my_fontcoll.Families(0)

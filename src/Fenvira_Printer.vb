@@ -62,8 +62,8 @@ Public Class Fenvira_Printer
 
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
         ev.PageSettings.PrinterSettings = pDiag.PrinterSettings
-        ' Stretches the image to fill the printable area, so its aspect ratio is not kept.
-        ev.Graphics.DrawImage(m_Image, ev.Graphics.VisibleClipBounds)
+        ' Stretches the image to fill the area inside the margins, so its aspect ratio is not kept.
+        ev.Graphics.DrawImage(m_Image, ev.MarginBounds)
         ev.Graphics.RotateTransform(90)
         ' Always a single page, since the whole image is drawn on it.
         ev.HasMorePages = False
