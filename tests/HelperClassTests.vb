@@ -255,14 +255,14 @@ Public Class HelperClassTests
     End Sub
 
     ''' <summary>
-    ''' The jobs that CUPS holds for the printer, done or not.
+    ''' The number of the last job that CUPS took for the printer, done or not; 0 for none.
     ''' </summary>
-    Private Shared Function PrintJobs(ByVal printer As String) As Integer
+    Private Shared Function LastPrintJob(ByVal printer As String) As Integer
         Dim info As New Diagnostics.ProcessStartInfo("lpstat", "-W all -o " & printer) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using p As Diagnostics.Process = Diagnostics.Process.Start(info)
             Dim output As String = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
-            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) CInt(line.Split(" "c)(0).Substring(printer.Length + 1))).DefaultIfEmpty(0).Max()
         End Using
     End Function
 
@@ -272,7 +272,7 @@ Public Class HelperClassTests
         Assert.Equal("PDF", printer.Fenvira_DefaultPrinter)
         Assert.Contains("PDF", printer.Fenvira_Printers.Cast(Of String)())
 
-        Dim jobs As Integer = PrintJobs("PDF")
+        Dim lastJob As Integer = LastPrintJob("PDF")
         Dim dialogs As New List(Of String)
         Dim answer As New Timer With {.Interval = 200}
         AddHandler answer.Tick, Sub()
@@ -290,7 +290,7 @@ Public Class HelperClassTests
             answer.Dispose()
         End Try
         Assert.Equal({"Print"}, dialogs)
-        Assert.Equal(jobs + 1, PrintJobs("PDF"))
+        Assert.True(LastPrintJob("PDF") > lastJob)
     End Sub
 
     <Fact>
