@@ -150,9 +150,11 @@ Public Class HelperClassTests
             Assert.Equal({Path.Combine(folder, "sub")}, fs.Fenvira_GetDirectories(folder).Cast(Of String)())
 
             Dim temp As String = fs.Fenvira_GetTemporaryFileName()
+            Dim other As String = fs.Fenvira_GetTemporaryFileName()
             Assert.True(File.Exists(temp))
-            Assert.NotEqual(temp, fs.Fenvira_GetTemporaryFileName())
+            Assert.NotEqual(temp, other)
             File.Delete(temp)
+            File.Delete(other)
         Finally
             Directory.Delete(folder, True)
         End Try
