@@ -8,7 +8,7 @@ Public Class PeriodicTableTests
     Public Sub P5_ClickingAnElementShowsItsInformation()
         RunProgram(Sub(main)
                        Dim errors As Integer = ErrorCount()
-                       Dim table = OpenFromMenu(Of frmPeriodicTableOfTheElements)(main, main.mnuPeriodicTable)
+                       Dim table = OpenFromMenu(Of frmPeriodicTableOfTheElements)(main.mnuPeriodicTable)
                        Assert.Equal("Periodic Table Of The Elements", table.Text)
                        table.bPT26.PerformClick()
                        Dim lines As String() = table.TextBox1.Text.Split({vbCrLf}, StringSplitOptions.None)
@@ -27,7 +27,7 @@ Public Class PeriodicTableTests
     <Fact>
     Public Sub P6_LabelsButtonSwitchesBetweenSymbolsAndNumbers()
         RunProgram(Sub(main)
-                       Dim table = OpenFromMenu(Of frmPeriodicTableOfTheElements)(main, main.mnuPeriodicTable)
+                       Dim table = OpenFromMenu(Of frmPeriodicTableOfTheElements)(main.mnuPeriodicTable)
                        Assert.Equal("H", table.bPT1.Text)
                        table.PT_btnLabels.PerformClick()
                        Assert.Equal("1", table.bPT1.Text)
@@ -45,7 +45,7 @@ Public Class PeriodicTableTests
     Public Sub P7_ColoursByGroupPhaseAndDensityWithTheThreshold()
         RunProgram(Sub(main)
                        Dim errors As Integer = ErrorCount()
-                       Dim table = OpenFromMenu(Of frmPeriodicTableOfTheElements)(main, main.mnuPeriodicTable)
+                       Dim table = OpenFromMenu(Of frmPeriodicTableOfTheElements)(main.mnuPeriodicTable)
                        table.cbo_Colors.SelectedIndex = 1
                        Assert.Equal(Color.FromArgb(128, 128, 255).ToArgb(), table.bPT3.BackColor.ToArgb())
 

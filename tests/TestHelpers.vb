@@ -28,9 +28,9 @@ Public Module TestHelpers
     End Sub
 
     ''' <summary>
-    ''' Clicks the menu item with that name and returns the window it opened.
+    ''' Clicks a menu item of the main window and returns the window it opened.
     ''' </summary>
-    Public Function OpenFromMenu(Of T As Form)(ByVal main As frmMain, ByVal menuItem As ToolStripMenuItem) As T
+    Public Function OpenFromMenu(Of T As Form)(ByVal menuItem As ToolStripMenuItem) As T
         menuItem.PerformClick()
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function

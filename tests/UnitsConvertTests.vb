@@ -6,7 +6,7 @@ Public Class UnitsConvertTests
     <Fact>
     Public Sub P2_MeasurementTabsScaleByTheUnitFactors()
         RunProgram(Sub(main)
-                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main, main.mnuUnitsConvert)
+                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main.mnuUnitsConvert)
                        Assert.Equal(21, f.Fenvira_TabControl1.TabPages.Count)
                        Assert.Equal("Weight", f.tabWeight.Text)
                        Calculate(f, f.tabWeight, f.cboMassUnit, "Kilogram", f.txtMassValue, "2", f.btnMassCalculate)
@@ -21,7 +21,7 @@ Public Class UnitsConvertTests
     <Fact>
     Public Sub P3_TemperatureTabUsesItsOwnFormulas()
         RunProgram(Sub(main)
-                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main, main.mnuUnitsConvert)
+                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main.mnuUnitsConvert)
                        Calculate(f, f.tabTemperature, f.cboTemperatureUnit, "Celsius", f.txtTemperatureValue, "100", f.btnTemperatureCalculate)
                        Assert.Equal("212", Result(f.lsvTemperatureReport, "Fahrenheit", 2))
                        Assert.Equal("373.15", Result(f.lsvTemperatureReport, "Kelvin", 2))
@@ -32,7 +32,7 @@ Public Class UnitsConvertTests
     <Fact>
     Public Sub P4_NumberSystemsTabRewritesTheNumberInEveryRadix()
         RunProgram(Sub(main)
-                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main, main.mnuUnitsConvert)
+                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main.mnuUnitsConvert)
                        Dim texts As New List(Of String)
                        Dim answer = AnswerMessageBoxes(DialogResult.OK, texts)
                        Calculate(f, f.tabNumberSystem, f.cboNumberSystemUnit, "Decimal", f.txtNumberSystemValue, "255", f.btnNumberSystemCalculate)
@@ -51,7 +51,7 @@ Public Class UnitsConvertTests
     Public Sub EmptyValueGivesOverflowAndNoErrorWindow()
         RunProgram(Sub(main)
                        Dim before As Integer = ErrorCount()
-                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main, main.mnuUnitsConvert)
+                       Dim f = OpenFromMenu(Of frmUnitsConvert)(main.mnuUnitsConvert)
                        f.txtMassValue.Select()
                        Calculate(f, f.tabWeight, f.cboMassUnit, "Kilogram", f.txtMassValue, "", f.btnMassCalculate)
                        Assert.Equal("Overflow", f.txtMassValue.Text)
