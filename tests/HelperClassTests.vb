@@ -125,15 +125,6 @@ Public Class HelperClassTests
         Assert.Equal(1024, g.Fenvira_ScreenResolution_Height)
     End Sub
 
-    ''' <summary>
-    ''' A new empty folder under the temp folder.
-    ''' </summary>
-    Private Shared Function NewTempFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "LanbeTecTests" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
     <Fact>
     Public Sub L17_FileSystemListsTempFileAndTextFile()
         Dim fs As New Fenvira_FileSystem

@@ -6,15 +6,6 @@ Imports System.IO
 Public Class LibraryControlTests
 
     ''' <summary>
-    ''' A new folder under the temp folder, removed by the caller.
-    ''' </summary>
-    Private Function NewTempFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "LanbeTec_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
-    ''' <summary>
     ''' The control as it is drawn on the screen.
     ''' </summary>
     Private Function Shot(ByVal c As Control) As Bitmap

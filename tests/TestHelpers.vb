@@ -1,6 +1,6 @@
 ''' <summary>
 ''' What the tests share: running the program as Sub Main starts it, reading the error count,
-''' and answering a modal message box.
+''' answering a modal message box, and a temporary folder.
 ''' </summary>
 Public Module TestHelpers
 
@@ -44,6 +44,15 @@ Public Module TestHelpers
 
     Public Function ErrorCount() As Integer
         Return CInt(ErrorWindow().lblNumberOfErrors.Text)
+    End Function
+
+    ''' <summary>
+    ''' A new empty folder under the temp folder, removed by the caller.
+    ''' </summary>
+    Public Function NewTempFolder() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "LanbeTecTests" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Return folder
     End Function
 
     ''' <summary>
