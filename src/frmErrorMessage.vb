@@ -1,6 +1,6 @@
 Public Class frmErrorMessage
 
-    Private Sub frmErrorMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmErrorMessage_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         Me.Text = GetText("Error", "Σφάλμα")
         lblErrors.Text = GetText("Number of errors", "Αριθμός σφαλμάτων")
     End Sub

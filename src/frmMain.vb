@@ -14,7 +14,7 @@ Public Class frmMain
     ''' </summary>
     Private Sub SetMenuTexts()
         mnuTools.Text = GetText("Tools", "Εργαλεία")
-        mnuCanIGuessYourNumber.Text = GetText("Can I find your number?", "Μπορώ να βρω τον αριθμό σου;")
+        mnuCanIGuessYourNumber.Text = GetText("Can I guess your Number?", "Μπορώ να μαντέψω τον αριθμό σου;")
         mnuSoftwareRemover.Text = GetText("Software Remover", "Κατάργηση εφαρμογών")
         mnuWebPagePhotographer.Text = GetText("Web Page Photographer", "Φωτογράφος ιστοσελίδων")
         mnuEnglishGreekDictionary.Text = GetText("English-Greek dictionary", "Αγγλοελληνικό λεξικό")

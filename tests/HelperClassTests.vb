@@ -50,9 +50,9 @@ Public Class HelperClassTests
         Assert.Equal({128, 128, 128}, RGB(g.Filter_Contrast(contrast, -100).GetPixel(0, 0)))
         Assert.Equal({200, 100, 128}, RGB(g.Filter_Contrast(contrast, 0).GetPixel(0, 0)))
 
-        Dim grey As Bitmap = MakeBitmap(1, 1, Function(x, y) Color.FromArgb(64, 64, 64))
-        Assert.Equal({128, 64, 64}, RGB(g.Filter_Gamma(grey, 2, 1, 1).GetPixel(0, 0)))
-        Assert.Equal({64, 64, 128}, RGB(g.Filter_Gamma(grey, 1, 1, 2).GetPixel(0, 0)))
+        Dim dark As Bitmap = MakeBitmap(1, 1, Function(x, y) Color.FromArgb(64, 127, 64))
+        Assert.Equal({128, 127, 64}, RGB(g.Filter_Gamma(dark, 2, 1, 1).GetPixel(0, 0)))
+        Assert.Equal({64, 127, 128}, RGB(g.Filter_Gamma(dark, 1, 1, 2).GetPixel(0, 0)))
 
         Assert.Equal({255, 80, 0}, RGB(g.Filter_Color(bright, 30, -20, -20).GetPixel(0, 0)))
 
@@ -163,22 +163,23 @@ Public Class HelperClassTests
         Try
             File.WriteAllText(Path.Combine(source, "same.txt"), "same")
             File.WriteAllText(Path.Combine(source, "changed.txt"), "old")
-            Directory.CreateDirectory(Path.Combine(source, "sub", "deeper"))
-            File.WriteAllText(Path.Combine(source, "sub", "deeper", "x.txt"), "x")
 
             fs.Fenvira_Synchronization_DirectorySynchronize(source, target)
-            Assert.Equal("x", File.ReadAllText(Path.Combine(target, "sub", "deeper", "x.txt")))
             Assert.Equal("same", File.ReadAllText(Path.Combine(target, "same.txt")))
-            Assert.Equal({3, 3, 1}, {copied, current, completed})
+            Assert.Equal({2, 2, 1}, {copied, current, completed})
 
             File.WriteAllText(Path.Combine(source, "changed.txt"), "new")
             File.SetLastWriteTime(Path.Combine(source, "changed.txt"), Date.Now.AddHours(1))
+            Directory.CreateDirectory(Path.Combine(source, "sub", "deeper"))
+            File.WriteAllText(Path.Combine(source, "sub", "deeper", "x.txt"), "x")
             File.WriteAllText(Path.Combine(target, "extra.txt"), "extra")
             Directory.CreateDirectory(Path.Combine(target, "old", "older"))
             File.WriteAllText(Path.Combine(target, "old", "older", "y.txt"), "y")
+            Directory.CreateDirectory(Path.Combine(target, "sub"))
             File.WriteAllText(Path.Combine(target, "sub", "z.txt"), "z")
 
             fs.Fenvira_Synchronization_DirectorySynchronize(source, target)
+            Assert.Equal("x", File.ReadAllText(Path.Combine(target, "sub", "deeper", "x.txt")))
             Assert.Equal("new", File.ReadAllText(Path.Combine(target, "changed.txt")))
             Assert.False(File.Exists(Path.Combine(target, "extra.txt")))
             Assert.False(Directory.Exists(Path.Combine(target, "old")))
@@ -248,14 +249,32 @@ Public Class HelperClassTests
     End Sub
 
     ''' <summary>
-    ''' The number of the last job that CUPS took for the printer, done or not; 0 for none.
+    ''' The number of the last job that CUPS took for the printer (which: all or completed); 0 for none.
     ''' </summary>
-    Private Shared Function LastPrintJob(ByVal printer As String) As Integer
-        Dim info As New Diagnostics.ProcessStartInfo("lpstat", "-W all -o " & printer) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+    Private Shared Function LastPrintJob(ByVal printer As String, Optional ByVal which As String = "all") As Integer
+        Dim info As New Diagnostics.ProcessStartInfo("lpstat", "-W " & which & " -o " & printer) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using p As Diagnostics.Process = Diagnostics.Process.Start(info)
             Dim output As String = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
             Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) CInt(line.Split(" "c)(0).Substring(printer.Length + 1))).DefaultIfEmpty(0).Max()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Waits until the PDF printer has done the job, then gives the bounding box of the marks on the
+    ''' page that cups-pdf wrote into ~/PDF, as Ghostscript's bbox device finds it ("0 0 0 0" if blank).
+    ''' </summary>
+    Private Shared Function PrintedBoundingBox(ByVal job As Integer) As String
+        For i As Integer = 1 To 600
+            If LastPrintJob("PDF", "completed") >= job Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Dim pdf As String = Directory.GetFiles(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"), "*_" & job & ".pdf").Single()
+        Dim info As New Diagnostics.ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -dSAFER -sDEVICE=bbox """ & pdf & """") With {.UseShellExecute = False, .RedirectStandardError = True}
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(info)
+            Dim output As String = p.StandardError.ReadToEnd()
+            p.WaitForExit()
+            Return output
         End Using
     End Function
 
@@ -283,7 +302,9 @@ Public Class HelperClassTests
             answer.Dispose()
         End Try
         Assert.Equal({"Print"}, dialogs)
-        Assert.True(LastPrintJob("PDF") > lastJob)
+        Dim job As Integer = LastPrintJob("PDF")
+        Assert.True(job > lastJob)
+        Assert.Matches("%%BoundingBox: \d+ \d+ [1-9]\d* [1-9]", PrintedBoundingBox(job))
     End Sub
 
     <Fact>

@@ -22,7 +22,7 @@ Public Class LibraryControlTests
     Public Sub L1_FocusColours()
         Using f As New Form
             Dim other As New Button
-            Dim controls() As Control = {New JalvoNia, New Fenvira_ComboBox, New Fenvira_ListBox}
+            Dim controls() As Control = {New JalvoNia, New Fenvira_ComboBox, New Fenvira_ListBox, New Fenvira_TextBox}
             f.Controls.Add(other)
             f.Controls.AddRange(controls)
             f.Show()
