@@ -274,6 +274,7 @@ Public Class HelperClassTests
         Using p As Diagnostics.Process = Diagnostics.Process.Start(info)
             Dim output As String = p.StandardError.ReadToEnd()
             p.WaitForExit()
+            File.Delete(pdf)
             Return output
         End Using
     End Function
