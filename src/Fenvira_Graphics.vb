@@ -653,9 +653,9 @@ Public Class Fenvira_Graphics
                 Dim blueGamma(255) As Byte
 
                 For i As Integer = 0 To 255
-                    redGamma(i) = CType(Math.Min(255, CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelR))), Byte)
-                    greenGamma(i) = CType(Math.Min(255, CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelG))), Byte)
-                    blueGamma(i) = CType(Math.Min(255, CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelB))), Byte)
+                    redGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelR)), Byte)
+                    greenGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelG)), Byte)
+                    blueGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelB)), Byte)
                 Next
 
                 Dim bmData As System.Drawing.Imaging.BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), _
@@ -694,9 +694,9 @@ Public Class Fenvira_Graphics
                 Dim blueGamma(255) As Byte
 
                 For i As Integer = 0 To 255
-                    redGamma(i) = CType(Math.Min(255, CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelR))), Byte)
-                    greenGamma(i) = CType(Math.Min(255, CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelG))), Byte)
-                    blueGamma(i) = CType(Math.Min(255, CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelB))), Byte)
+                    redGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelR)), Byte)
+                    greenGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelG)), Byte)
+                    blueGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelB)), Byte)
                 Next
 
                 Dim btm As Bitmap = New Bitmap(bmp.Width, bmp.Height, bmp.PixelFormat)
