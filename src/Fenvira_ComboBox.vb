@@ -120,8 +120,8 @@ Public Class Fenvira_ComboBox
         Dim ActualPosition As Int32
         BackupPosition = Me.SelectedIndex
         ActualPosition = Me.SelectedIndex
-        ' The last item stays where it is.
-        If BackupPosition < Me.Items.Count - 1 Then
+        ' The last item stays where it is, and nothing moves while no item is selected.
+        If BackupPosition >= 0 And BackupPosition < Me.Items.Count - 1 Then
             ActualPosition = BackupPosition + 1
             Dim o As Object = Me.SelectedItem
             Me.Items.RemoveAt(BackupPosition)

@@ -95,9 +95,11 @@ Public Class Fenvira_ComboBox_ColorsList
             Else
                 e.Graphics.FillRectangle(SystemBrushes.Window, e.Bounds)
             End If
-            e.Graphics.FillRectangle(New SolidBrush(Color.FromName(thisName)), aRect)
+            Dim swatchBrush As New SolidBrush(Color.FromName(thisName))
+            e.Graphics.FillRectangle(swatchBrush, aRect)
             e.Graphics.DrawRectangle(myPen, aRect)
             e.Graphics.DrawString(thisName, Me.Font, myBrush, tRect.Left, tRect.Top)
+            swatchBrush.Dispose()
             myBrush.Dispose()
             myPen.Dispose()
         End If

@@ -87,6 +87,7 @@ Public Class Fenvira_ComboBox_FontsList
 
         ' Set Rectangle structure bounds to size of the current item being painted 
         NewRec = e.Bounds
+        Dim TextBrush As New SolidBrush(e.ForeColor)
 
         ' An index of -1 makes Items(e.Index) throw, and an item that is not a ComboBoxFontItem
         ' fails the CType. Both cases fall to the Catch.
@@ -95,7 +96,7 @@ Public Class Fenvira_ComboBox_FontsList
             ComboItem = CType(Items(e.Index), ComboBoxFontItem)
 
             ' Paint the text for the item in the combobox using the font of the item
-            e.Graphics.DrawString(ComboItem.Text, ComboItem.Font, New SolidBrush(e.ForeColor), NewRec.Left, NewRec.Top)
+            e.Graphics.DrawString(ComboItem.Text, ComboItem.Font, TextBrush, NewRec.Left, NewRec.Top)
 
         Catch ex As Exception
             ' Paint the item at index position of the control in the control's font, or if
@@ -104,13 +105,14 @@ Public Class Fenvira_ComboBox_FontsList
 
             If e.Index <> -1 Then
                 ' Items of another type land here and show their index number, not their text.
-                e.Graphics.DrawString(e.Index.ToString, e.Font, New SolidBrush(e.ForeColor), NewRec.Left, NewRec.Top)
+                e.Graphics.DrawString(e.Index.ToString, e.Font, TextBrush, NewRec.Left, NewRec.Top)
             Else
                 ' Index -1 is the edit portion with no item, so the control's Text is drawn in the
                 ' control's font.
-                e.Graphics.DrawString(Text, e.Font, New SolidBrush(e.ForeColor), NewRec.Left, NewRec.Top)
+                e.Graphics.DrawString(Text, e.Font, TextBrush, NewRec.Left, NewRec.Top)
             End If
         End Try
+        TextBrush.Dispose()
 
         ' Called after custom painting, so DrawItem handlers draw on top of it.
         MyBase.OnDrawItem(e)

@@ -36,7 +36,7 @@ Public Class Fenvira_DateTimePicker
     'Changer la couleur de la zone de combo lorsque le controle recoit le focus
     <Description("If true, the properties Fenvira_ActiveControlColor and Fenvira_NotActiveControlColor are active")> _
     <Category("Fenvira Extensions")> _
-    <DefaultValue(False)> _
+    <DefaultValue(True)> _
     Public Property Fenvira_ActiveControlColorEnable() As Boolean
         Get
             Return m_ActiveControlColorEnable

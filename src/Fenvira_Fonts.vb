@@ -33,6 +33,7 @@ Public Class Fenvira_Fonts
             ' first name is my_col(1).
             my_col.Add(mycoll(i).Name)
         Next i
+        fonts.Dispose()
 
         'returning the collection
         Return my_col

@@ -159,9 +159,11 @@ Public Class Fenvira_Graphics
                 bmp.UnlockBits(bmData)
                 btm.UnlockBits(bmData2)
 
+                bmp.Dispose()
                 bmp = btm
 
             Case Else
+                bmp.Dispose()
                 Return Nothing
         End Select
         Return bmp
@@ -169,12 +171,13 @@ Public Class Fenvira_Graphics
     End Function
 
     ''' <summary>
-    ''' Plain average grey. No format check is made: 24bpp is stepped as 3 bytes per pixel and every
-    ''' other format as 4. Integer division truncates, so 10 + 20 + 31 = 61 gives 20.
+    ''' Plain average grey. An indexed image is first copied to 32bpp ARGB; then 24bpp is stepped as
+    ''' 3 bytes per pixel and every other format as 4. Integer division truncates, so 10 + 20 + 31 =
+    ''' 61 gives 20.
     ''' </summary>
     Function Filter_Greyscale_byRGBAverage(ByVal TheImage As Image) As Bitmap
 
-        Dim b As Bitmap = CType(TheImage.Clone, Bitmap)
+        Dim b As Bitmap = If((TheImage.PixelFormat And Imaging.PixelFormat.Indexed) <> 0, New Bitmap(TheImage), CType(TheImage.Clone, Bitmap))
 
         With b
 
@@ -324,9 +327,11 @@ Public Class Fenvira_Graphics
                 bmp.UnlockBits(bmData)
                 btm.UnlockBits(bmData2)
 
+                bmp.Dispose()
                 bmp = btm
 
             Case Else
+                bmp.Dispose()
                 Return Nothing
 
         End Select
@@ -503,9 +508,11 @@ Public Class Fenvira_Graphics
                 bmp.UnlockBits(bmData)
                 btm.UnlockBits(bmData2)
 
+                bmp.Dispose()
                 bmp = btm
 
             Case Else
+                bmp.Dispose()
                 Return Nothing
         End Select
 
@@ -624,9 +631,11 @@ Public Class Fenvira_Graphics
                 bmp.UnlockBits(bmData)
                 btm.UnlockBits(bmData2)
 
+                bmp.Dispose()
                 bmp = btm
 
             Case Else
+                bmp.Dispose()
                 Return Nothing
         End Select
 
@@ -733,9 +742,11 @@ Public Class Fenvira_Graphics
                 bmp.UnlockBits(bmData)
                 btm.UnlockBits(bmData2)
 
+                bmp.Dispose()
                 bmp = btm
 
             Case Else
+                bmp.Dispose()
                 Return Nothing
         End Select
 
@@ -862,9 +873,11 @@ Public Class Fenvira_Graphics
                 bmp.UnlockBits(bmData)
                 btm.UnlockBits(bmData2)
 
+                bmp.Dispose()
                 bmp = btm
 
             Case Else
+                bmp.Dispose()
                 Return Nothing
         End Select
 
@@ -923,8 +936,8 @@ Public Class Fenvira_Graphics
     ''' Ripple effect. The horizontal shift follows a sine of the row and the vertical shift a
     ''' cosine of the column, each with a 128-pixel period and amplitude WaterFactor. Example:
     ''' WaterFactor 10 on row 32 gives sin(pi/2) = 1, so every pixel in that row samples 10 columns
-    ''' to the right. Coordinates are absolute. Smoothing = True selects the whole-pixel
-    ''' OffsetFilterAbs; False selects the bilinear OffsetFilterAntiAlias.
+    ''' to the right. Coordinates are absolute. Smoothing = True selects the bilinear
+    ''' OffsetFilterAntiAlias; False selects the whole-pixel OffsetFilterAbs.
     ''' </summary>
     Function Filter_Water(ByVal TheImage As Image, ByVal WaterFactor As Integer, ByVal Smoothing As Boolean) As Bitmap
 
@@ -972,9 +985,9 @@ Public Class Fenvira_Graphics
         Dim Done As Boolean = False
 
         If Smoothing = True Then
-            Done = Me.OffsetFilterAbs(bmp, intPoints)
-        Else
             Done = Me.OffsetFilterAntiAlias(bmp, floatPoints)
+        Else
+            Done = Me.OffsetFilterAbs(bmp, intPoints)
         End If
 
         Return bmp
@@ -1029,12 +1042,12 @@ Public Class Fenvira_Graphics
 
     ''' <summary>
     ''' Neighbours are read from the untouched copy bmp1, so writes to bmp never feed into later
-    ''' pixels. No pixel-format check is made: 24bpp is stepped as 3 bytes per pixel and every other
-    ''' format as 4.
+    ''' pixels. An indexed image is first copied to 32bpp ARGB; then 24bpp is stepped as 3 bytes per
+    ''' pixel and every other format as 4.
     ''' </summary>
     Function Filter_EdgeEnhance(ByVal TheImage As Image, ByVal Threshold As Integer) As Bitmap
 
-        Dim bmp As Bitmap = CType(TheImage.Clone(), Bitmap)
+        Dim bmp As Bitmap = If((TheImage.PixelFormat And Imaging.PixelFormat.Indexed) <> 0, New Bitmap(TheImage), CType(TheImage.Clone(), Bitmap))
         Dim bmp1 As Bitmap = CType(bmp.Clone(), Bitmap)
         Dim bmData As System.Drawing.Imaging.BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), _
             Imaging.ImageLockMode.ReadWrite, bmp.PixelFormat)
@@ -1095,6 +1108,7 @@ Public Class Fenvira_Graphics
 
         bmp.UnlockBits(bmData)
         bmp1.UnlockBits(bmData2)
+        bmp1.Dispose()
 
         Return bmp
 
@@ -1107,7 +1121,7 @@ Public Class Fenvira_Graphics
     ''' </summary>
     Function Filter_Difference(ByVal TheImage As Image) As Bitmap
 
-        Dim bmp As Bitmap = CType(TheImage.Clone(), Bitmap)
+        Dim bmp As Bitmap = If((TheImage.PixelFormat And Imaging.PixelFormat.Indexed) <> 0, New Bitmap(TheImage), CType(TheImage.Clone(), Bitmap))
         Dim bmp1 As Bitmap = CType(bmp.Clone(), Bitmap)
         Dim bmData As Imaging.BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), _
             Imaging.ImageLockMode.ReadWrite, bmp.PixelFormat)
@@ -1158,6 +1172,7 @@ Public Class Fenvira_Graphics
 
         bmp.UnlockBits(bmData)
         bmp1.UnlockBits(bmData2)
+        bmp1.Dispose()
 
         Return bmp
 
@@ -1169,9 +1184,9 @@ Public Class Fenvira_Graphics
     ''' <summary>
     ''' Absolute mapping: offset(x, y) holds the source coordinate whose colour lands on (x, y).
     ''' Reads come from a clone, so a pixel already written in this pass is never read back as a
-    ''' source. A coordinate outside the bitmap leaves the destination pixel unchanged. Only the
-    ''' three colour bytes are copied, so in 32bpp the destination's alpha byte stays. The result is
-    ''' written into the caller's bitmap b itself, and the function always returns True.
+    ''' source. A coordinate outside the bitmap leaves the destination pixel unchanged. In 32bpp the
+    ''' alpha byte moves with the three colour bytes. The result is written into the caller's bitmap
+    ''' b itself, and the function always returns True.
     ''' </summary>
     Private Function OffsetFilterAbs(ByRef b As Bitmap, ByVal offset(,) As Point) As Boolean
 
@@ -1207,6 +1222,7 @@ Public Class Fenvira_Graphics
                     System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition, r)
                     System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition + 1, g)
                     System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition + 2, bc)
+                    If nOffset = 4 Then System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition + 3, System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, byteOffset + 3))
 
                 End If
             Next
@@ -1214,6 +1230,7 @@ Public Class Fenvira_Graphics
 
         b.UnlockBits(bmDest)
         bSrc.UnlockBits(bmSrc)
+        bSrc.Dispose()
 
         Return True
 
@@ -1222,7 +1239,7 @@ Public Class Fenvira_Graphics
     ''' <summary>
     ''' Relative mapping: offset(x, y) is added to (x, y) to find the source pixel. The other rules
     ''' match OffsetFilterAbs: reads come from a clone, an out-of-range source leaves the pixel
-    ''' unchanged, alpha is untouched, results go into b, and the return value is True.
+    ''' unchanged, alpha moves with the colour, results go into b, and the return value is True.
     ''' </summary>
     Private Function OffsetFilter(ByRef b As Bitmap, ByVal offset(,) As Point) As Boolean
 
@@ -1258,6 +1275,7 @@ Public Class Fenvira_Graphics
                     System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition, r)
                     System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition + 1, g)
                     System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition + 2, bc)
+                    If nOffset = 4 Then System.Runtime.InteropServices.Marshal.WriteByte(ptDest, bytePosition + 3, System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, byteOffset + 3))
 
                 End If
 
@@ -1266,6 +1284,7 @@ Public Class Fenvira_Graphics
 
         b.UnlockBits(bmDest)
         bSrc.UnlockBits(bmSrc)
+        bSrc.Dispose()
 
         Return True
 
@@ -1353,6 +1372,7 @@ Public Class Fenvira_Graphics
 
         b.UnlockBits(bmDest)
         bSrc.UnlockBits(bmSrc)
+        bSrc.Dispose()
 
         Return True
 

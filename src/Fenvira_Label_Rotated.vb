@@ -104,7 +104,9 @@ Public Class Fenvira_Label_Rotated
         Dim g As Graphics = e.Graphics
         ' Clears only the invalidated area; the setters invalidate the whole control, so after a
         ' property change that is the full surface.
-        g.FillRectangle(New SolidBrush(Me.BackColor), e.ClipRectangle)
+        Dim BackBrush As New SolidBrush(Me.BackColor)
+        g.FillRectangle(BackBrush, e.ClipRectangle)
+        BackBrush.Dispose()
 
         If (m_Border = True) Then
             ' Drawn before the transform so the border stays square to the control while the text
@@ -116,7 +118,10 @@ Public Class Fenvira_Label_Rotated
         ' at (0,0). For a 200x50 control the origin is (100,25).
         g.TranslateTransform(Me.Size.Width / 2, Me.Size.Height / 2)
         g.RotateTransform(-m_Angle)
-        g.DrawString(m_Text, Me.Font, New SolidBrush(Me.m_TextColor), 0, 0, sFormat)
+        Dim TextBrush As New SolidBrush(Me.m_TextColor)
+        g.DrawString(m_Text, Me.Font, TextBrush, 0, 0, sFormat)
+        TextBrush.Dispose()
+        sFormat.Dispose()
     End Sub
 
 End Class

@@ -38,7 +38,7 @@ Public Class Fenvira_ListView
     'Changer la couleur de la zone de combo lorsque le controle recoit le focus
     <Description("If true, the properties Fenvira_ActiveControlColor and Fenvira_NotActiveControlColor are active")> _
     <Category("Fenvira Extensions")> _
-    <DefaultValue(False)> _
+    <DefaultValue(True)> _
     Public Property Fenvira_ActiveControlColorEnable() As Boolean
         Get
             Return m_ActiveControlColorEnable
@@ -145,7 +145,7 @@ Public Class Fenvira_ListView
     ''' match the ANSI structure filled by SHGetFileInfoA.
     ''' </summary>
     Private Structure SHFILEINFO    '"FileInfo" Win32 data structure
-        Public hIcon As Integer
+        Public hIcon As IntPtr
         Public iIcon As Integer
         Public dwAttributes As Integer
         <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=MAX_PATH), VBFixedString(MAX_PATH)> Public szDisplayName As String
@@ -178,10 +178,10 @@ Public Class Fenvira_ListView
     ''' </summary>
     Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfoA" _
         (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, _
-        ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
+        ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As IntPtr
 
     Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hWnd As IntPtr, _
-        ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+        ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As IntPtr) As IntPtr
 
     Private Const MAX_PATH As Integer = 260
     Private Const LVM_FIRST As Integer = &H1000
@@ -193,7 +193,7 @@ Public Class Fenvira_ListView
     ''' <summary>
     ''' Indexed by the same 0 and 1 used as wParam: large, then small.
     ''' </summary>
-    Private inSysIMageList(2) As Integer
+    Private inSysIMageList(2) As IntPtr
 
     ''' <summary>
     ''' Rebuilds the columns and items on each call. Only files directly in ThePath are listed, not
@@ -244,13 +244,14 @@ Public Class Fenvira_ListView
         ' items follow that order.
         Dim fInfo_Icon As New SHFILEINFO()
         Dim cbFileInfo As Integer = Marshal.SizeOf(fInfo_Icon)
-        ' Each call fills iIcon with the file's position in the system image list attached above.
-        Dim flags As SHGFI = SHGFI.ICON Or SHGFI.SMALLICON
+        ' Each call fills iIcon with the file's position in the system image list attached above,
+        ' and creates no icon handle.
+        Dim flags As SHGFI = SHGFI.SYSICONINDEX Or SHGFI.SMALLICON
         Dim lvItem As ListViewItem
         Dim finfo_File As System.IO.FileInfo
         Me.BeginUpdate()
         Me.Items.Clear()
-        For iFiles As Short = 0 To L_List.Length - 1
+        For iFiles As Integer = 0 To L_List.Length - 1
             'Access FileInfo and gets the flag "icon" in fInfo_icon
             SHGetFileInfo(L_List(iFiles), 0, fInfo_Icon, cbFileInfo, flags)
             finfo_File = New System.IO.FileInfo(L_List(iFiles))

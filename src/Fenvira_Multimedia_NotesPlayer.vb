@@ -24,10 +24,10 @@ Public Class Fenvira_Multimedia_NotesPlayer
         ' next field; channel 16 turns the status into &HA0, which is not a note-on.
         Message = &H90 + NoteBetween0And127 * &H100 + VolumeBetween0And127 * &H10000 + ChannelBetween0And15
         midiOutShortMsg(MIDIOutHandle, Message)
-        ' Only a note-on is sent. The sleep blocks the calling thread for the whole
-        ' duration but does not end the note, which keeps sounding after the method
-        ' returns.
+        ' The sleep blocks the calling thread for the whole duration, then a note-off
+        ' (status &H80 plus the channel, same note) ends the note.
         System.Threading.Thread.Sleep(DurationInMilliseconds)
+        midiOutShortMsg(MIDIOutHandle, &H80 + NoteBetween0And127 * &H100 + ChannelBetween0And15)
     End Sub
 
     ''' <summary>
@@ -53,6 +53,7 @@ Public Class Fenvira_Multimedia_NotesPlayer
         Message = &H90 + Note * &H100 + VolumeBetween0And127 * &H10000 + ChannelBetween0And15
         midiOutShortMsg(MIDIOutHandle, Message)
         System.Threading.Thread.Sleep(DurationInMilliseconds)
+        midiOutShortMsg(MIDIOutHandle, &H80 + Note * &H100 + ChannelBetween0And15)
     End Sub
 
     Public Sub Fenvira_PlayNoteBasicOctaveEnum(ByRef Note As BasicOctaveNotes, ByRef VolumeBetween0And127 As Integer, ByVal ChannelBetween0And15 As Integer, ByVal DurationInMilliseconds As Integer)
@@ -62,6 +63,7 @@ Public Class Fenvira_Multimedia_NotesPlayer
         Message = &H90 + Note * &H100 + VolumeBetween0And127 * &H10000 + ChannelBetween0And15
         midiOutShortMsg(MIDIOutHandle, Message)
         System.Threading.Thread.Sleep(DurationInMilliseconds)
+        midiOutShortMsg(MIDIOutHandle, &H80 + Note * &H100 + ChannelBetween0And15)
     End Sub
 
     Public Sub SetMusicalInstrument(ByVal MusicalInstrument As Integer, ByVal ChannelBetween0And15 As Integer)

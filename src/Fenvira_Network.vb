@@ -41,10 +41,9 @@ Public Class Fenvira_Network
 
 #Region "DownloadingFiles"
     Public Function Fenvira_DownloadFile_AndGetHTML(ByVal URL As String) As String
-        Dim MyWebClient As New System.Net.WebClient()
-        ' The bytes are decoded as ASCII whatever charset the page uses, so each byte above
-        ' 127 comes back as "?".
-        Return System.Text.Encoding.ASCII.GetString(MyWebClient.DownloadData(URL))
+        ' The text is decoded by the charset that the server names, else as UTF-8.
+        Dim MyWebClient As New System.Net.WebClient() With {.Encoding = System.Text.Encoding.UTF8}
+        Return MyWebClient.DownloadString(URL)
     End Function
 
     Public Sub Fenvira_DownloadFile_AndSaveItAsFile(ByVal Address As String, ByVal FilenameToSave As String)

@@ -37,7 +37,7 @@ Public Class Fenvira_NumericUpDown
 
     <Category("Fenvira Extensions")> _
     <Description("If true, the properties Fenvira_ActiveControlColor and Fenvira_NotActiveControlColor are active")> _
-    <DefaultValueAttribute(False)> _
+    <DefaultValueAttribute(True)> _
     Public Property Fenvira_ActiveControlColorEnable() As Boolean
         Get
             Return m_ActiveControlColorEnable

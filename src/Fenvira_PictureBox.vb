@@ -40,7 +40,7 @@ Public Class Fenvira_PictureBox
             Return SetWallpaperResult.Error
         End If
         ' save bitmap to temp location
-        Me.Image.Save(My.Computer.FileSystem.SpecialDirectories.ProgramFiles & "\Descktop.bmp", ImageFormat.Bmp)
+        Me.Image.Save(My.Computer.FileSystem.SpecialDirectories.Temp & "\Descktop.bmp", ImageFormat.Bmp)
 
         Try
             ' The style values are stored as strings under the current user's Desktop key.
@@ -64,7 +64,9 @@ Public Class Fenvira_PictureBox
 
             ' Runs after the registry writes so the chosen style is already in place when the
             ' saved bitmap is applied.
-            SystemParametersInfo(20, 0, My.Computer.FileSystem.SpecialDirectories.ProgramFiles & "\Descktop.bmp", &H2 Or &H1)
+            If Not SystemParametersInfo(20, 0, My.Computer.FileSystem.SpecialDirectories.Temp & "\Descktop.bmp", &H2 Or &H1) Then
+                Return SetWallpaperResult.Error
+            End If
         Catch ex As Exception
             Return SetWallpaperResult.Error
         End Try
@@ -188,6 +190,7 @@ Public Class Fenvira_PictureBox
         g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         Dim cRect As New Rectangle(0, 0, Width, Height)
         g.DrawImage(Source, cRect, X, Y, Width, Height, GraphicsUnit.Pixel)
+        g.Dispose()
         Return nBmp
     End Function
 
@@ -217,6 +220,7 @@ Public Class Fenvira_PictureBox
             Next
         Next
 
+        bmpBitmap.Dispose()
         Return bmpNewBitmap
 
     End Function
@@ -265,6 +269,7 @@ Public Class Fenvira_PictureBox
             Next
         Next
 
+        bmpBitmap.Dispose()
         Return bmpNewBitmap
 
     End Function
@@ -294,6 +299,7 @@ Public Class Fenvira_PictureBox
             Next
         Next
 
+        bmpBitmap.Dispose()
         Return bmpNewBitmap
 
     End Function
@@ -329,6 +335,7 @@ Public Class Fenvira_PictureBox
             Next
         Next
 
+        bmpBitmap.Dispose()
         Return bmpNewBitmap
 
     End Function

@@ -214,13 +214,14 @@ Public Class Fenvira_RegionalInformations
         Dim idCurLayout As Integer
         Dim LocaleID As Integer
         ' Starting from Nothing means every string field stays Nothing when no layout or
-        ' language ID is found, and Language stays 0, which is Greek.
+        ' language ID is found, and Language is then Unknown.
         Fenvira_GetLocalInformation_FromWindowID = Nothing
+        Fenvira_GetLocalInformation_FromWindowID.Language = Fenvira_Language.Unknown
         ' A thread ID of 0 asks for the calling thread's layout.
         idCurLayout = GetKeyboardLayout(WindowID)
-        ' The layout arrives as a signed Integer, so a layout with its top bit set is negative
-        ' and is handled the same as zero.
-        If idCurLayout > 0 Then
+        ' The layout arrives as a signed Integer, so a layout with its top bit set is negative;
+        ' only zero means no layout.
+        If idCurLayout <> 0 Then
             LocaleID = LoWord(idCurLayout) '// Language Code
             If LocaleID <> 0 Then
                 ' &H1 is LOCALE_ILANGUAGE, so this holds the language ID as hex text, such as

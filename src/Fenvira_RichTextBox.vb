@@ -107,9 +107,10 @@ Public Class Fenvira_RichTextBox
     '-------------------------------------------------------------
 
     Public Sub Fenvira_Selected_Font_BoldChange()
-        ' SelectionFont is Nothing when the selection mixes fonts, so these toggles need a
-        ' selection with a single font. Each style bit is added at most once, so += gives the same
+        ' SelectionFont is Nothing when the selection mixes fonts; such a selection first takes
+        ' the control's Font. Each style bit is added at most once, so += gives the same
         ' result as Or. Only the named style flips and the others are carried over.
+        If Me.SelectionFont Is Nothing Then Me.SelectionFont = Me.Font
         Dim NewStyle As FontStyle = FontStyle.Regular
         If Not Me.SelectionFont.Bold Then
             NewStyle += FontStyle.Bold
@@ -123,11 +124,12 @@ Public Class Fenvira_RichTextBox
         If Me.SelectionFont.Strikeout Then
             NewStyle += FontStyle.Strikeout
         End If
-        ' The new font takes its family and size from the control's Font, not from the selection.
-        Me.SelectionFont = New Font(Me.Font, NewStyle)
+        ' The new font keeps the selection's family and size.
+        Me.SelectionFont = New Font(Me.SelectionFont, NewStyle)
     End Sub
 
     Public Sub Fenvira_Selected_Font_ItalicChange()
+        If Me.SelectionFont Is Nothing Then Me.SelectionFont = Me.Font
         Dim NewStyle As FontStyle = FontStyle.Regular
         If Me.SelectionFont.Bold Then
             NewStyle += FontStyle.Bold
@@ -141,10 +143,11 @@ Public Class Fenvira_RichTextBox
         If Me.SelectionFont.Strikeout Then
             NewStyle += FontStyle.Strikeout
         End If
-        Me.SelectionFont = New Font(Me.Font, NewStyle)
+        Me.SelectionFont = New Font(Me.SelectionFont, NewStyle)
     End Sub
 
     Public Sub Fenvira_Selected_Font_UnderlineChange()
+        If Me.SelectionFont Is Nothing Then Me.SelectionFont = Me.Font
         Dim NewStyle As FontStyle = FontStyle.Regular
         If Me.SelectionFont.Bold Then
             NewStyle += FontStyle.Bold
@@ -158,10 +161,11 @@ Public Class Fenvira_RichTextBox
         If Me.SelectionFont.Strikeout Then
             NewStyle += FontStyle.Strikeout
         End If
-        Me.SelectionFont = New Font(Me.Font, NewStyle)
+        Me.SelectionFont = New Font(Me.SelectionFont, NewStyle)
     End Sub
 
     Public Sub Fenvira_Selected_Font_StrikeoutChange()
+        If Me.SelectionFont Is Nothing Then Me.SelectionFont = Me.Font
         Dim NewStyle As FontStyle = FontStyle.Regular
         If Me.SelectionFont.Bold Then
             NewStyle += FontStyle.Bold
@@ -175,12 +179,12 @@ Public Class Fenvira_RichTextBox
         If Not Me.SelectionFont.Strikeout Then
             NewStyle += FontStyle.Strikeout
         End If
-        Me.SelectionFont = New Font(Me.Font, NewStyle)
+        Me.SelectionFont = New Font(Me.SelectionFont, NewStyle)
     End Sub
 
     Public Sub Fenvira_Selected_Font_Regular()
-        ' This also resets family and size to the control's Font.
-        Me.SelectionFont = New Font(Me.Font, FontStyle.Regular)
+        ' The selection keeps its family and size; one of mixed fonts takes the control's Font.
+        Me.SelectionFont = New Font(If(Me.SelectionFont, Me.Font), FontStyle.Regular)
     End Sub
 
     '-------------------------------------------------------------
@@ -293,11 +297,11 @@ Public Class Fenvira_RichTextBox
 
     Public Sub Fenvira_FindAndChangeBackColor(ByVal SearchText As String, ByVal BackColor As Drawing.Color, _
                                            ByVal MatchCase As Boolean, ByVal WholeWords As Boolean)
+        If SearchText Is Nothing Then Exit Sub
         Me.SuspendLayout()
         Dim pos As Integer
         Dim TheseRichTextBoxFinds As RichTextBoxFinds
         Dim varStart As Integer = 0
-        If SearchText Is Nothing Then Exit Sub
         ' Select Case True takes the first Case that holds, so the combined case must stay first.
         Select Case True
             Case MatchCase And WholeWords
@@ -351,7 +355,7 @@ Public Class Fenvira_RichTextBox
 
     <Category("Fenvira Extensions"), _
     Description("If true, the properties Fenvira_ActiveControlColor and Fenvira_NotActiveControlColor are active"), _
-    DefaultValueAttribute(False)> _
+    DefaultValueAttribute(True)> _
     Public Property Fenvira_ActiveControlColorEnable() As Boolean
         Get
             Return m_ActiveControlColorEnable

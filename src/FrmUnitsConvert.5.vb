@@ -220,13 +220,13 @@ Partial Public Class frmUnitsConvert
             LoadUnits(lsvMomentReport, cboMomentUnit, "Poundal yard", "pdl*yd", 0.126420330281414D)
             ' Dyne rows use 0.00001 N per dyne times the length in meters. For example, a dyne
             ' foot is 0.00001 × 0.3048 = 0.000003048.
-            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne meter", "dyn/m", 0.00001)
-            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne decimeter", "dyn/dm", 0.000001)
-            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne centimeter", "dyn/cm", 0.0000001)
-            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne millimeter", "dyn/mm", 0.00000001)
-            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne feet", "dyn/ft", 0.000003048)
-            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne inch", "dyn/in", 0.000000254)
-            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne yard", "dyn/yd", 0.000009144)
+            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne meter", "dyn*m", 0.00001)
+            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne decimeter", "dyn*dm", 0.000001)
+            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne centimeter", "dyn*cm", 0.0000001)
+            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne millimeter", "dyn*mm", 0.00000001)
+            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne feet", "dyn*ft", 0.000003048)
+            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne inch", "dyn*in", 0.000000254)
+            LoadUnits(lsvMomentReport, cboMomentUnit, "Dyne yard", "dyn*yd", 0.000009144)
 
         Catch ex As Exception
             HandleException(ex)

@@ -182,14 +182,14 @@ Public Class InformationClass
 
     Public ReadOnly Property OSUpTime() As String
         Get
-            Dim rHours, rMins, rSecs, rMSecs, intRemainder, intTickCount As Integer
+            Dim rHours, rMins, rSecs, rMSecs, intRemainder As Integer, intTickCount As Long
             Dim strHours As String = "", strMins As String = "", strSecs As String = "", strMSecs As String = ""
 
             Try
                 Application.DoEvents()
-                ' Milliseconds since system start as a 32-bit Integer, which turns negative after
-                ' about 24.9 days of uptime.
-                intTickCount = Environment.TickCount
+                ' Milliseconds since system start. TickCount is a 32-bit Integer that turns
+                ' negative after about 24.9 days, so it is read as unsigned (up to 49.7 days).
+                intTickCount = Environment.TickCount And &HFFFFFFFFL
                 ' Each loop body runs once: Mod leaves a remainder below its divisor, so the exit
                 ' test holds on the first pass.
                 Do

@@ -155,11 +155,11 @@ Module MainModule
     ''' Blocks the calling thread, so a call on the UI thread freezes the windows for that time.
     ''' </summary>
     Public Declare Sub Sleep Lib "kernel32" _
-             (ByVal dwMilliseconds As Long)
+             (ByVal dwMilliseconds As Integer)
 
     Public Declare Function GetWindowsDirectory Lib "kernel32" _
         Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, _
-        ByVal nSize As Long) As Long
+        ByVal nSize As Integer) As Integer
 
     ''' <summary>
     ''' Converts the point in place through the ByRef argument.
@@ -218,7 +218,7 @@ Module MainModule
     Public Const WM_SYSCOMMAND As Integer = &H112
     Public Const MONITOR_OFF As Integer = 2
     Public Const MONITOR_LOWPOWER As Integer = 1
-    Public Const MONITOR_ON As Integer = 0
+    Public Const MONITOR_ON As Integer = -1
     Public Const SC_MONITORPOWER As Integer = &HF170
 
     ''' <summary>
@@ -580,10 +580,10 @@ Module MainModule
     ''' </summary>
     Public Const LVM_GETHEADER As Integer = &H101F
     Public Const HDM_FIRST As Integer = &H1200
-    Public Const HDM_SETIMAGELIST As Integer = &H1200
-    Public Const HDM_GETIMAGELIST As Integer = &H1200
-    Public Const HDM_GETITEM As Integer = &H1200
-    Public Const HDM_SETITEM As Integer = &H1200
+    Public Const HDM_SETIMAGELIST As Integer = &H1208
+    Public Const HDM_GETIMAGELIST As Integer = &H1209
+    Public Const HDM_GETITEM As Integer = &H1203
+    Public Const HDM_SETITEM As Integer = &H1204
 
     '==================================================
     'BEGIN SHGetFileInfo Constants
@@ -650,7 +650,7 @@ Module MainModule
 
     Public Declare Auto Function SystemParametersInfo Lib "User32.dll" _
             Alias "SystemParametersInfo" (ByVal uiAction As Short, ByVal uiParam As Short, _
-            ByVal pvParam As Short, ByVal WinIni As Short) As Boolean
+            ByRef pvParam As Integer, ByVal WinIni As Short) As Boolean
 
     ''' <summary>
     ''' dwMsg packs status, first data byte and second data byte into the low three bytes. For
@@ -827,8 +827,8 @@ Module MainModule
         ByVal lpKeyName As String, _
             ByVal lpDefault As String, _
             ByVal lpReturnedString As String, _
-            ByVal nSize As Long, _
-            ByVal lpFileName As String) As Long
+            ByVal nSize As Integer, _
+            ByVal lpFileName As String) As Integer
 
     Public Declare Auto Sub GlobalMemoryStatusEx Lib "kernel32" _
      (ByRef lpBuffer As MEMORYSTATUSEX)

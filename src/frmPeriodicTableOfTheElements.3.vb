@@ -321,7 +321,7 @@ Partial Public Class frmPeriodicTableOfTheElements
 
     End Class
 
-    Private Function NumCheck(ByVal theVar As Double) As Boolean
+    Private Function NumCheck(ByVal theVar As Object) As Boolean
         Try
             Dim test As Double = theVar
         Catch

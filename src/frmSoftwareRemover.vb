@@ -69,10 +69,13 @@ Public Class frmSoftwareRemover
                 InstallLoc = RegKey.GetValue("InstallLocation", "")
                 UnistalStr = RegKey.GetValue("UnInstallString", "")
                 Populate_Array()
+                RegKey.Close()
             Next
         Catch ex As Exception
             ' Any exception ends the scan; entries already added stay listed.
             MsgBox(ex.Message)
+        Finally
+            If regsubkey IsNot Nothing Then regsubkey.Close()
         End Try
     End Sub
 
@@ -83,6 +86,8 @@ Public Class frmSoftwareRemover
 
     Private Sub RefreshApplications()
         Lstbox_App.Items.Clear()
+        ' The cleared list has no selection, so there is nothing to uninstall until one is picked.
+        btnUninstall.Enabled = False
         ' After the first refresh this list and MainApplist are one object, so this Clear also
         ' empties the list RegReader appends to; without it every refresh lists each program
         ' again.

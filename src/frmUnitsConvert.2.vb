@@ -168,7 +168,7 @@ Partial Public Class frmUnitsConvert
 				' A failure outside the per-row handlers lands here, mainly text that CDec cannot
 				' parse. Because the first pass writes nothing, the result column keeps whatever
 				' it showed before.
-				Me.ActiveControl.Text = GetText("Overflow", "Υπερχείλιση")
+				txtTemperatureValue.Text = GetText("Overflow", "Υπερχείλιση")
 			End Try
 
 		Catch ex As Exception

@@ -35,7 +35,6 @@ Partial Public Class frmUnitsConvert
 						Continue For
 					End If
 				Next
-				MsgBox(intNumber)
 				For Each foundUnit As MyListViewItem In MyLVW.Items
 
 					' Each row has its own Try, so a value one base cannot show marks only that
@@ -57,8 +56,8 @@ Partial Public Class frmUnitsConvert
 
 			Catch ex As Exception
 				' Any exception here, including an entry that does not parse, replaces the text of
-				' whichever control has focus.
-				Me.ActiveControl.Text = GetText("Overflow", "Υπερχείλιση")
+				' the entry box.
+				MyTextBox.Text = GetText("Overflow", "Υπερχείλιση")
 			End Try
 		Catch ex As Exception
 			HandleException(ex)
@@ -217,7 +216,7 @@ Partial Public Class frmUnitsConvert
 				Next
 
 			Catch ex As Exception
-				Me.ActiveControl.Text = GetText("Overflow", "Υπερχείλιση")
+				MyTextBox.Text = GetText("Overflow", "Υπερχείλιση")
 			End Try
 		Catch ex As Exception
 			HandleException(ex)

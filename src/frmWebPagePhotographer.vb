@@ -3,12 +3,13 @@ Public Class frmWebPagePhotographer
     Private Sub btnCapturePicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCapturePicture.Click
         Try
             ' Both buttons stay disabled until DocumentCompleted re-enables them, so a navigation
-            ' that never completes leaves them off.
+            ' that never completes leaves them off; one that fails at once gives Capture back.
             btnCapturePicture.Enabled = False
             btnSaveCapturedPicture.Enabled = False
 
             Fenvira_WebBrowser1.Navigate(txtURL.Text)
         Catch ex As Exception
+            btnCapturePicture.Enabled = True
             HandleException(ex)
         End Try
     End Sub
@@ -27,6 +28,7 @@ Public Class frmWebPagePhotographer
             ' The bitmap and the rectangle share the page's scroll size, so nothing is cropped.
             Fenvira_WebBrowser1.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
 
+            If picOutput.Image IsNot Nothing Then picOutput.Image.Dispose()
             picOutput.Image = bmp
 
             btnCapturePicture.Enabled = True
@@ -44,13 +46,14 @@ Public Class frmWebPagePhotographer
 
     Private Sub btnSaveCapturedPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveCapturedPicture.Click
         Try
-            Dim sf As SaveFileDialog = New SaveFileDialog
+            Using sf As SaveFileDialog = New SaveFileDialog
 
-            sf.Filter = "BMP file (*.bmp)|*.bmp"
+                sf.Filter = "BMP file (*.bmp)|*.bmp"
 
-            If sf.ShowDialog = Windows.Forms.DialogResult.OK Then
-                picOutput.Image.Save(sf.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-            End If
+                If sf.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    picOutput.Image.Save(sf.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+                End If
+            End Using
         Catch ex As Exception
             HandleException(ex)
         End Try

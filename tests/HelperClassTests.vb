@@ -26,6 +26,24 @@ Public Class HelperClassTests
         Return Color.FromArgb(x * 4, y * 4, 0)
     End Function
 
+    ''' <summary>
+    ''' An 8bpp indexed bitmap whose pixel (x, y) is palette entry index(x, y).
+    ''' </summary>
+    Private Shared Function MakeIndexedBitmap(ByVal width As Integer, ByVal height As Integer, ByVal palette() As Color, ByVal index As Func(Of Integer, Integer, Byte)) As Bitmap
+        Dim bmp As New Bitmap(width, height, Imaging.PixelFormat.Format8bppIndexed)
+        Dim entries As Imaging.ColorPalette = bmp.Palette
+        palette.CopyTo(entries.Entries, 0)
+        bmp.Palette = entries
+        Dim data As Imaging.BitmapData = bmp.LockBits(New Rectangle(0, 0, width, height), Imaging.ImageLockMode.WriteOnly, bmp.PixelFormat)
+        For x As Integer = 0 To width - 1
+            For y As Integer = 0 To height - 1
+                Runtime.InteropServices.Marshal.WriteByte(data.Scan0, y * data.Stride + x, index(x, y))
+            Next
+        Next
+        bmp.UnlockBits(data)
+        Return bmp
+    End Function
+
     Private Shared Function RGB(ByVal c As Color) As Integer()
         Return {c.R, c.G, c.B}
     End Function
@@ -37,6 +55,8 @@ Public Class HelperClassTests
 
         Assert.Equal({124, 124, 124}, RGB(g.Filter_Greyscale_ByCalculations(bmp).GetPixel(0, 0)))
         Assert.Equal({20, 20, 20}, RGB(g.Filter_Greyscale_byRGBAverage(bmp).GetPixel(1, 0)))
+        Dim indexed As Bitmap = MakeIndexedBitmap(8, 2, {Color.FromArgb(200, 100, 50), Color.FromArgb(10, 20, 31)}, Function(x, y) CByte(x Mod 2))
+        Assert.Equal({20, 20, 20}, RGB(g.Filter_Greyscale_byRGBAverage(indexed).GetPixel(7, 1)))
         Assert.Equal({55, 155, 205}, RGB(g.Filter_Invert(bmp).GetPixel(0, 0)))
         Assert.Equal({200, 100, 50}, RGB(bmp.GetPixel(0, 0)))
 
@@ -85,6 +105,10 @@ Public Class HelperClassTests
         Next
         Assert.True(moved > 1000)
 
+        Dim clear As New Bitmap(2, 1, Imaging.PixelFormat.Format32bppArgb)
+        clear.SetPixel(1, 0, Color.Blue)
+        Assert.Equal({Color.Blue.ToArgb(), 0}, {g.Filter_Flip(clear, True, False).GetPixel(0, 0).ToArgb(), clear.GetPixel(1, 0).A})
+
         Dim flipped As Bitmap = g.Filter_Flip(bmp, True, False)
         Assert.Same(bmp, flipped)
         Assert.Equal(Where(63, 5).ToArgb(), flipped.GetPixel(0, 5).ToArgb())
@@ -107,6 +131,10 @@ Public Class HelperClassTests
         Assert.Equal({160, 160, 160}, RGB(enhanced.GetPixel(2, 2)))
         Assert.Equal({200, 200, 200}, RGB(enhanced.GetPixel(3, 2)))
         Assert.Equal({40, 40, 40}, RGB(g.Filter_EdgeEnhance(bmp, 160).GetPixel(2, 2)))
+
+        Dim indexed As Bitmap = MakeIndexedBitmap(6, 6, {Color.FromArgb(40, 40, 40), Color.FromArgb(200, 200, 200)}, Function(x, y) CByte(If(x < 3, 0, 1)))
+        Assert.Equal({160, 160, 160}, RGB(g.Filter_EdgeEnhance(indexed, 100).GetPixel(2, 2)))
+        Assert.Equal({160, 160, 160}, RGB(g.Filter_Difference(indexed).GetPixel(2, 2)))
     End Sub
 
     <Fact>
@@ -228,7 +256,8 @@ Public Class HelperClassTests
             Sub()
                 For i As Integer = 1 To 2
                     Dim context As Net.HttpListenerContext = server.GetContext()
-                    Dim body() As Byte = Text.Encoding.ASCII.GetBytes("<html>" & context.Request.Url.AbsolutePath & "</html>")
+                    Dim body() As Byte = Text.Encoding.UTF8.GetBytes("<html>" & context.Request.Url.AbsolutePath & " νερό</html>")
+                    context.Response.ContentType = "text/html; charset=utf-8"
                     context.Response.OutputStream.Write(body, 0, body.Length)
                     context.Response.Close()
                 Next
@@ -236,9 +265,9 @@ Public Class HelperClassTests
         Dim saved As String = Path.Combine(Path.GetTempPath(), "LanbeTecTests" & Guid.NewGuid().ToString("N") & ".html")
         Try
             Dim network As New Fenvira_Network
-            Assert.Equal("<html>/page.html</html>", network.Fenvira_DownloadFile_AndGetHTML(url))
+            Assert.Equal("<html>/page.html νερό</html>", network.Fenvira_DownloadFile_AndGetHTML(url))
             network.Fenvira_DownloadFile_AndSaveItAsFile(url, saved)
-            Assert.Equal("<html>/page.html</html>", File.ReadAllText(saved))
+            Assert.Equal("<html>/page.html νερό</html>", File.ReadAllText(saved))
             Assert.True(serving.Wait(10000))
             Assert.Equal(Environment.MachineName, network.Fenvira_ComputerName)
             Assert.Equal(Environment.UserName, network.Fenvira_UserName)

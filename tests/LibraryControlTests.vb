@@ -22,7 +22,7 @@ Public Class LibraryControlTests
     Public Sub L1_FocusColours()
         Using f As New Form
             Dim other As New Button
-            Dim controls() As Control = {New JalvoNia, New Fenvira_ComboBox, New Fenvira_ListBox, New Fenvira_TextBox}
+            Dim controls() As Control = {New JalvoNia, New Fenvira_ComboBox, New Fenvira_ListBox, New Fenvira_TextBox, New Fenvira_ListView, New Fenvira_NumericUpDown, New Fenvira_DateTimePicker, New Fenvira_RichTextBox}
             f.Controls.Add(other)
             f.Controls.AddRange(controls)
             f.Show()
@@ -39,6 +39,8 @@ Public Class LibraryControlTests
                 c.Focus()
                 Application.DoEvents()
                 Assert.Equal(Color.White, CType(c, Control).BackColor)
+                ' The designer saves the switch turned off, since on is its default.
+                Assert.True(ComponentModel.TypeDescriptor.GetProperties(c)("Fenvira_ActiveControlColorEnable").ShouldSerializeValue(c), c.GetType().Name)
             Next
         End Using
     End Sub
@@ -72,6 +74,10 @@ Public Class LibraryControlTests
                 Assert.Equal({"Two", "One", "Three"}, box.Items.Cast(Of String)())
                 box.Fenvira_MoveSelectedItemDown()
                 Assert.Equal({"One", "Two", "Three"}, box.Items.Cast(Of String)())
+                box.SelectedIndex = -1
+                box.Fenvira_MoveSelectedItemDown()
+                Assert.Equal({"One", "Two", "Three"}, box.Items.Cast(Of String)())
+                box.SelectedIndex = 1
                 box.Fenvira_MoveSelectedItemLast()
                 Assert.Equal({"One", "Three", "Two"}, box.Items.Cast(Of String)())
                 box.Fenvira_MoveSelectedItemFirst()
@@ -237,6 +243,10 @@ Public Class LibraryControlTests
             Assert.Equal(FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout, box.SelectionFont.Style)
             box.Fenvira_Selected_Font_Regular()
             Assert.Equal(FontStyle.Regular, box.SelectionFont.Style)
+            ' A selection keeps its own family and size.
+            box.SelectionFont = New Font("DejaVu Serif", 14)
+            box.Fenvira_Selected_Font_BoldChange()
+            Assert.Equal({"DejaVu Serif", "14", "Bold"}, {box.SelectionFont.Name, box.SelectionFont.Size.ToString(), box.SelectionFont.Style.ToString()})
         End Using
     End Sub
 

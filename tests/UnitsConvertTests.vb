@@ -25,6 +25,10 @@ Public Class UnitsConvertTests
                        Calculate(f, f.tabTemperature, f.cboTemperatureUnit, "Celsius", f.txtTemperatureValue, "100", f.btnTemperatureCalculate)
                        Assert.Equal("212", Result(f.lsvTemperatureReport, "Fahrenheit", 2))
                        Assert.Equal("373.15", Result(f.lsvTemperatureReport, "Kelvin", 2))
+                       ' Text that is no number is marked in the box it was typed in, not on the button.
+                       f.btnTemperatureCalculate.Select()
+                       Calculate(f, f.tabTemperature, f.cboTemperatureUnit, "Celsius", f.txtTemperatureValue, "warm", f.btnTemperatureCalculate)
+                       Assert.Equal({"Overflow", "Calculate"}, {f.txtTemperatureValue.Text, f.btnTemperatureCalculate.Text})
                        f.Close()
                    End Sub)
     End Sub
@@ -33,7 +37,8 @@ Public Class UnitsConvertTests
     Public Sub P4_NumberSystemsTabRewritesTheNumberInEveryRadix()
         RunProgram(Sub(main)
                        Dim f = OpenFromMenu(Of frmUnitsConvert)(main.mnuUnitsConvert)
-                       Dim answer = AnswerMessageBoxes(DialogResult.OK)
+                       Dim boxes As New List(Of String)
+                       Dim answer = AnswerMessageBoxes(DialogResult.OK, boxes)
                        Calculate(f, f.tabNumberSystem, f.cboNumberSystemUnit, "Decimal", f.txtNumberSystemValue, "255", f.btnNumberSystemCalculate)
                        Assert.Equal("11111111", Result(f.lsvNumberSystemReport, "Binary", 1))
                        Assert.Equal("FF", Result(f.lsvNumberSystemReport, "Hexadecimal", 1))
@@ -42,6 +47,7 @@ Public Class UnitsConvertTests
                        Assert.Equal("11111111", Result(f.lsvNumberSystemReport, "Binary", 1))
                        Calculate(f, f.tabNumberSystem, f.cboNumberSystemUnit, "Hexadecimal", f.txtNumberSystemValue, "1G", f.btnNumberSystemCalculate)
                        answer.Dispose()
+                       Assert.Empty(boxes)
                        Assert.Equal("Overflow", Result(f.lsvNumberSystemReport, "Binary", 1))
                        Assert.Equal("Overflow", Result(f.lsvNumberSystemReport, "Hexadecimal", 1))
                        f.Close()
