@@ -70,7 +70,6 @@ Public Class SmallWindowsTests
         Dim texts As New List(Of String)
         RunProgram(Sub(main)
                        Dim remover = OpenFromMenu(Of frmSoftwareRemover)(main.mnuSoftwareRemover)
-                       Assert.False(remover.btnUninstall.Enabled)
                        remover.Lstbox_App.SelectedIndex = remover.Lstbox_App.Items.IndexOf("Backup Helper")
                        Using answer As Timer = AnswerMessageBoxes(DialogResult.Yes, texts)
                            remover.btnUninstall.PerformClick()

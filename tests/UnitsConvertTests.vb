@@ -14,6 +14,8 @@ Public Class UnitsConvertTests
                        Assert.Equal("4.40924524369755", Result(f.lsvMassReport, "Pound (Britain)", 2))
                        Calculate(f, f.tabComputerCapacity, f.cboComputerCapacityUnit, "Kilobyte", f.txtComputerCapacityValue, "1", f.btnComputerCapacityCalculate)
                        Assert.Equal("1024", Result(f.lsvComputerCapacityReport, "Byte", 2))
+                       Calculate(f, f.tabForcePerLength, f.cboForcePerLengthUnit, "Kilonewton per inch", f.txtForcePerLengthValue, "1", f.btnForcePerLengthCalculate)
+                       Assert.Equal("39370.0787401575", Result(f.lsvForcePerLengthReport, "Newton per meter", 2))
                        f.Close()
                    End Sub)
     End Sub
