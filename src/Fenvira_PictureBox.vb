@@ -96,7 +96,7 @@ Public Class Fenvira_PictureBox
     ''' <summary>
     ''' MoveX and MoveY keep the grab point in control coordinates.
     ''' </summary>
-    Private Sub UserControl1_MouseDown(ByVal sender As Object, _
+    Private Sub Fenvira_PictureBox_MouseDown(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         If Not m_Fenvira_AllowControlMovementAtRuntime Then Exit Sub
         ' MouseMove checks only this flag, so switching movement off during a drag does not stop
@@ -105,7 +105,7 @@ Public Class Fenvira_PictureBox
         MoveX = e.X
         MoveY = e.Y
     End Sub
-    Private Sub UserControl1_MouseMove(ByVal sender As Object, _
+    Private Sub Fenvira_PictureBox_MouseMove(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         ' e.X is relative to the control, which has already moved, so the difference is the
         ' pointer's travel since the last move. Example: grabbed at 10 and pointer now at 14, Left
@@ -115,7 +115,7 @@ Public Class Fenvira_PictureBox
             Me.Top += e.Y - MoveY
         End If
     End Sub
-    Private Sub UserControl1_MouseUp(ByVal sender As Object, _
+    Private Sub Fenvira_PictureBox_MouseUp(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         MoveMouseDown = False
     End Sub

@@ -8,7 +8,7 @@ Public Class frmCanIGuessYourNumber
     Dim intPage As Short = 0
     Dim intAnswer As Short
 
-    Private Sub frmCanIFindYourNumber_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCanIGuessYourNumber_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             Me.Text = GetText("Can I guess your Number?", "Μπορώ να μαντέψω τον αριθμό σου;")

@@ -5,7 +5,7 @@ Partial Public Class frmPeriodicTableOfTheElements
     ''' Filters keystrokes for any amount-style entry. An empty Case lets the key through; only Case
     ''' Else sets e.Handled, which stops the character from reaching the box.
     ''' </summary>
-    Private Sub txtScroll_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PT_txtScroll.KeyPress '用于任何相关的输入，如金额，重量......
+    Private Sub PT_txtScroll_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PT_txtScroll.KeyPress '用于任何相关的输入，如金额，重量......
         Try
             ' Asc gives the character code. For example, typing "5" gives 53, which falls in 48 To
             ' 57 and is accepted, while "a" gives 97 and is eaten.

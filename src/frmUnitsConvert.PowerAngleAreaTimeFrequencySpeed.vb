@@ -419,7 +419,7 @@ Partial Public Class frmUnitsConvert
         End Try
     End Sub
 
-    Private Sub btnDensityCalculate_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDensityCalculate.Click
+    Private Sub btnDensityCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDensityCalculate.Click
         Try
 
             MakeCalculation(lsvDensityReport, cboDensityUnit, txtDensityValue)

@@ -59,7 +59,7 @@ Public Class frmWebPagePhotographer
         End Try
     End Sub
 
-    Private Sub frmWebPageCapture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWebPagePhotographer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Text = GetText("Web Page Photographer", "Φωτογράφος ιστοσελίδων")
             btnCapturePicture.Text = GetText("Capture Picture", "Δημιουργία εικόνας")
