@@ -58,11 +58,11 @@ Public Class Fenvira_Disks
     Public Function Fenvira_DiskSize(ByVal Path As String) As Long
         ' The call fills three values. The second is returned here as the disk size, and the other
         ' two are discarded.
-        Dim f1 As Long
-        Dim f2 As Long
-        Dim f3 As Long
-        GetDiskFreeSpaceEx(Path, f1, f2, f3)
-        Return f2
+        Dim Available As Long
+        Dim Capacity As Long
+        Dim Free As Long
+        GetDiskFreeSpaceEx(Path, Available, Capacity, Free)
+        Return Capacity
     End Function
 
     ''' <summary>
@@ -73,11 +73,11 @@ Public Class Fenvira_Disks
     Public Function Fenvira_AvailableDiskSize(ByVal Path As String) As Long
         ' The first value filled by the call is returned as the available space, and the other two
         ' are discarded.
-        Dim f1 As Long
-        Dim f2 As Long
-        Dim f3 As Long
-        GetDiskFreeSpaceEx(Path, f1, f2, f3)
-        Return f1
+        Dim Available As Long
+        Dim Capacity As Long
+        Dim Free As Long
+        GetDiskFreeSpaceEx(Path, Available, Capacity, Free)
+        Return Available
     End Function
 
     ''' <summary>

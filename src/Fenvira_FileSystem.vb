@@ -148,8 +148,8 @@ Public Class Fenvira_FileSystem
         Dim ADirectorys As Array
         Dim ADirectory As String
 
-        Dim M As Array
-        Dim P As String
+        Dim AFiles As Array
+        Dim AFile As String
 
         'Work With Directories
 
@@ -175,21 +175,21 @@ Public Class Fenvira_FileSystem
         End If
 
         '   Work With FIles
-        M = Directory.GetFiles(SourceDirectory)
-        For Each P In M
-            If File.Exists(P) Then
-                If File.Exists(DirectoryToSynchronize & P.Remove(0, SourceDirectory.Length)) Then
+        AFiles = Directory.GetFiles(SourceDirectory)
+        For Each AFile In AFiles
+            If File.Exists(AFile) Then
+                If File.Exists(DirectoryToSynchronize & AFile.Remove(0, SourceDirectory.Length)) Then
                     ' Files are compared only by last write time. Any difference, including a
                     ' newer target, overwrites the target.
-                    If File.GetLastWriteTime(P) <> File.GetLastWriteTime(DirectoryToSynchronize & P.Remove(0, SourceDirectory.Length)) Then
+                    If File.GetLastWriteTime(AFile) <> File.GetLastWriteTime(DirectoryToSynchronize & AFile.Remove(0, SourceDirectory.Length)) Then
                         RaiseEvent Fenvira_Synchronization_CurrentFile()
-                        File.Copy(P, DirectoryToSynchronize & P.Remove(0, SourceDirectory.Length), True)
+                        File.Copy(AFile, DirectoryToSynchronize & AFile.Remove(0, SourceDirectory.Length), True)
                         RaiseEvent Fenvira_Synchronization_FileCopied()
                     End If
                 Else 'not exists
                     RaiseEvent Fenvira_Synchronization_CurrentFile()
                     ' The target is known to be absent here, so no overwrite flag is needed.
-                    File.Copy(P, DirectoryToSynchronize & P.Remove(0, SourceDirectory.Length))
+                    File.Copy(AFile, DirectoryToSynchronize & AFile.Remove(0, SourceDirectory.Length))
                     RaiseEvent Fenvira_Synchronization_FileCopied()
                 End If
             End If
@@ -228,11 +228,11 @@ Public Class Fenvira_FileSystem
     End Sub
 
     Private Sub Fenvira_Synchronization_DelFile(ByVal SyncSource As String, ByVal DesDir As String, ByVal DelDir As String)
-        Dim TheFile As Array
+        Dim TheFiles As Array
         Dim AFile As String
 
-        TheFile = Directory.GetFiles(DelDir)
-        For Each AFile In TheFile
+        TheFiles = Directory.GetFiles(DelDir)
+        For Each AFile In TheFiles
             ' Target "D:\B\Old\x.txt" minus "D:\B" gives "\Old\x.txt", which is then checked as
             ' "C:\A\Old\x.txt" in the source.
             If Not File.Exists(SyncSource & AFile.Remove(0, DesDir.Length)) Then

@@ -87,7 +87,7 @@ Public Class Fenvira_Graphics
 
                 Dim Scan0 As IntPtr = bmData.Scan0
                 Dim Stride As Integer = bmData.Stride
-                Dim nWidth As Integer
+                Dim bytePosition As Integer
                 Dim nOffset As Byte = If(bmp.PixelFormat = Imaging.PixelFormat.Format24bppRgb, 3, 4)
                 Dim r As Byte
                 Dim g As Byte
@@ -96,21 +96,21 @@ Public Class Fenvira_Graphics
                 For y As Integer = 0 To bmp.Height - 1
                     For x As Integer = 0 To bmp.Width - 1
 
-                        nWidth = (y * Stride + x * nOffset)
+                        bytePosition = (y * Stride + x * nOffset)
 
-                        r = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth)
-                        g = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth + 1)
-                        b = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth + 2)
+                        b = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition)
+                        g = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 1)
+                        r = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 2)
 
-                        ' Offset 2 is red in GDI+ order, so b holds red and the weights 0.299,
-                        ' 0.587 and 0.114 fall on red, green and blue. They sum to 1, so the
+                        ' Offset 2 is red in GDI+ order; the weights 0.299, 0.587 and 0.114 fall
+                        ' on red, green and blue. They sum to 1, so the
                         ' result fits in a byte. Example: red 200, green 100 and blue 50 give 59.8
                         ' + 58.7 + 5.7 = 124.2, stored as 124.
-                        Dim a As Byte = CByte((0.299 * b + 0.587 * g + 0.114 * r))
+                        Dim a As Byte = CByte((0.299 * r + 0.587 * g + 0.114 * b))
 
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth, a)
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth + 1, a)
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth + 2, a)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition, a)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 1, a)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 2, a)
 
                     Next
                 Next
@@ -240,19 +240,19 @@ Public Class Fenvira_Graphics
 
                 For y As Integer = 0 To bmp.Height - 1
                     For x As Integer = 0 To bmp.Width - 1
-                        Dim nWidth As Integer = (y * Stride + x * 3)
-                        Dim r As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth)
-                        Dim g As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth + 1)
-                        Dim b As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth + 2)
+                        Dim bytePosition As Integer = (y * Stride + x * 3)
+                        Dim r As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition)
+                        Dim g As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 1)
+                        Dim b As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 2)
 
                         r = CType(255 - r, Byte)
                         g = CType(255 - g, Byte)
                         b = CType(255 - b, Byte)
 
 
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth, r)
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth + 1, g)
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth + 2, b)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition, r)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 1, g)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 2, b)
 
                     Next
                 Next
@@ -269,19 +269,19 @@ Public Class Fenvira_Graphics
 
                 For y As Integer = 0 To bmp.Height - 1
                     For x As Integer = 0 To bmp.Width - 1
-                        Dim nWidth As Integer = (y * Stride + x * 4)
-                        Dim r As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth)
-                        Dim g As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth + 1)
-                        Dim b As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, nWidth + 2)
+                        Dim bytePosition As Integer = (y * Stride + x * 4)
+                        Dim r As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition)
+                        Dim g As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 1)
+                        Dim b As Byte = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 2)
 
                         r = CType(255 - r, Byte)
                         g = CType(255 - g, Byte)
                         b = CType(255 - b, Byte)
 
 
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth, r)
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth + 1, g)
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, nWidth + 2, b)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition, r)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 1, g)
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 2, b)
 
                     Next
                 Next
@@ -351,7 +351,7 @@ Public Class Fenvira_Graphics
 
         ' VB array bounds are upper indexes, so this array is (Width + 1) by (Height + 1). Only
         ' indexes 0 to Width - 1 and 0 to Height - 1 are filled or read.
-        Dim PointF(b.Width, b.Height) As Point
+        Dim intPoints(b.Width, b.Height) As Point
 
         Dim Width As Integer
         Dim Height As Integer
@@ -362,13 +362,13 @@ Public Class Fenvira_Graphics
 
         For i As Integer = 0 To Width - 1
             For j As Integer = 0 To Height - 1
-                PointF(i, j).X = CType(IIf(bHorz, Width - (i + 1), i), Integer)
-                PointF(i, j).Y = CType(IIf(bVert, Height - (j + 1), j), Integer)
+                intPoints(i, j).X = CType(IIf(bHorz, Width - (i + 1), i), Integer)
+                intPoints(i, j).Y = CType(IIf(bVert, Height - (j + 1), j), Integer)
             Next
         Next
 
         Dim Done As Boolean = False
-        Done = Me.OffsetFilterAbs(b, PointF)
+        Done = Me.OffsetFilterAbs(b, intPoints)
 
         ' OffsetFilterAbs always returns True, so this loop pumps the message queue once and
         ' exits.
@@ -682,15 +682,13 @@ Public Class Fenvira_Graphics
                     For x As Integer = 0 To bmp.Width - 1
 
                         bytePosition = (y * Stride + x * nOffset)
-                        r = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition)
+                        b = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition)
                         g = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 1)
-                        b = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 2)
+                        r = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 2)
 
-                        ' The byte at offset 0 is blue, so the variable r here holds blue and goes
-                        ' through blueGamma. Offset 2 holds red and goes through redGamma.
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition, blueGamma(r))
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition, blueGamma(b))
                         System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 1, greenGamma(g))
-                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 2, redGamma(b))
+                        System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition + 2, redGamma(r))
 
                     Next
                 Next
@@ -897,7 +895,7 @@ Public Class Fenvira_Graphics
 
         Dim bmp1Width As Integer = bmp.Width
         Dim bmp1Height As Integer = bmp.Height
-        Dim PointF(bmp1Width, bmp1Height) As Point
+        Dim intPoints(bmp1Width, bmp1Height) As Point
 
         Dim PFx As Integer
         Dim PFy As Integer
@@ -908,25 +906,25 @@ Public Class Fenvira_Graphics
                 ' With ShowGrid, the first column of each block gets offset -i. It therefore
                 ' samples column 0 of the same row and forms a grid line in that colour.
                 If ShowGrid AndAlso PFx = PixelWidth Then
-                    PointF(i, j).X = 0 - i
+                    intPoints(i, j).X = 0 - i
                 ElseIf i + PFx > 0 AndAlso i + PFx < bmp1Width Then
-                    PointF(i, j).X = PFx
+                    intPoints(i, j).X = PFx
                 Else
-                    PointF(i, j).X = 0
+                    intPoints(i, j).X = 0
                 End If
 
                 If ShowGrid AndAlso PFy = PixelWidth Then
-                    PointF(i, j).Y = 0 - j
+                    intPoints(i, j).Y = 0 - j
                 ElseIf j + PFy > 0 AndAlso j + PFy < bmp1Height Then
-                    PointF(i, j).Y = PFy
+                    intPoints(i, j).Y = PFy
                 Else
-                    PointF(i, j).Y = 0
+                    intPoints(i, j).Y = 0
                 End If
             Next
         Next
 
         Dim Done As Boolean = False
-        Done = Me.OffsetFilter(bmp, PointF)
+        Done = Me.OffsetFilter(bmp, intPoints)
 
         Return bmp
 
@@ -1011,31 +1009,31 @@ Public Class Fenvira_Graphics
         bmp1Width = bmp.Width
         bmp1Height = bmp.Height
 
-        Dim PointF(bmp1Width, bmp1Height) As Point
-        Dim hover As Short = CShort(Math.Floor(RandomJitterFactor / 2))
+        Dim intPoints(bmp1Width, bmp1Height) As Point
+        Dim halfFactor As Short = CShort(Math.Floor(RandomJitterFactor / 2))
         Dim r As Random = New Random()
 
         For i As Integer = 0 To bmp1Width - 1
             For j As Integer = 0 To bmp1Height - 1
-                PFx = r.Next(RandomJitterFactor) - hover
+                PFx = r.Next(RandomJitterFactor) - halfFactor
                 ' A shift that would leave the bitmap becomes 0, so pixels near an edge keep their
                 ' own position on that axis.
                 If i + PFx > 0 AndAlso i + PFx < bmp1Width Then
-                    PointF(i, j).X = PFx
+                    intPoints(i, j).X = PFx
                 Else
-                    PointF(i, j).X = 0
+                    intPoints(i, j).X = 0
                 End If
-                PFy = r.Next(RandomJitterFactor) - hover
+                PFy = r.Next(RandomJitterFactor) - halfFactor
                 If j + PFy > 0 AndAlso j + PFy < bmp1Height Then
-                    PointF(i, j).Y = PFy
+                    intPoints(i, j).Y = PFy
                 Else
-                    PointF(i, j).Y = 0
+                    intPoints(i, j).Y = 0
                 End If
             Next
         Next
 
         Dim Done As Boolean = False
-        Done = Me.OffsetFilter(bmp, PointF)
+        Done = Me.OffsetFilter(bmp, intPoints)
 
         Return bmp
     End Function
@@ -1293,8 +1291,7 @@ Public Class Fenvira_Graphics
     ''' <summary>
     ''' Bilinear sampling at the fractional source coordinate fp(i, j). Each colour channel is
     ''' blended from the 2x2 block at (floor X, floor Y). Example: X = 10.25 mixes columns 10 and 11
-    ''' with weights 0.75 and 0.25. The variables topRed, topGrn, botRed and botGrn are reused for
-    ''' all three channels, not only red and green.
+    ''' with weights 0.75 and 0.25.
     ''' </summary>
     Private Function OffsetFilterAntiAlias(ByRef b As Bitmap, ByVal fp(,) As FloatPoint) As Boolean
 
@@ -1310,10 +1307,10 @@ Public Class Fenvira_Graphics
         Dim xx As Integer, yy As Integer
         Dim X As Double, Y As Double
         Dim xWeight As Double, yWeight As Double
-        Dim topRed As Byte, topGrn As Byte
-        Dim botRed As Byte, botGrn As Byte
-        Dim tRed As Byte
-        Dim bRed As Byte
+        Dim topLeft As Byte, topRight As Byte
+        Dim bottomLeft As Byte, bottomRight As Byte
+        Dim top As Byte
+        Dim bottom As Byte
 
 
         For i As Integer = 0 To b.Width - 1
@@ -1331,39 +1328,39 @@ Public Class Fenvira_Graphics
                 ' unchanged.
                 If yy >= 0 AndAlso yy + 1 < b.Height AndAlso xx >= 0 AndAlso xx + 1 < b.Width Then
                     ' Top Row
-                    topRed = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + xx * nOffset)
-                    topGrn = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + (xx + 1) * nOffset)
+                    topLeft = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + xx * nOffset)
+                    topRight = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + (xx + 1) * nOffset)
                     ' Each blend is a weighted mean of two bytes, so it stays within 0 to 255 and
                     ' CByte cannot overflow.
-                    tRed = CByte(((1 - xWeight) * topRed) + (xWeight * topGrn))
+                    top = CByte(((1 - xWeight) * topLeft) + (xWeight * topRight))
 
                     ' Bottom Row
-                    botRed = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + xx * nOffset)
-                    botGrn = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + (xx + 1) * nOffset)
-                    bRed = CByte(((1 - xWeight) * botRed) + (xWeight * botGrn))
-                    System.Runtime.InteropServices.Marshal.WriteByte(ptDest, j * bmDest.Stride + i * nOffset, CByte(((1 - yWeight) * tRed) + (yWeight * bRed)))
+                    bottomLeft = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + xx * nOffset)
+                    bottomRight = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + (xx + 1) * nOffset)
+                    bottom = CByte(((1 - xWeight) * bottomLeft) + (xWeight * bottomRight))
+                    System.Runtime.InteropServices.Marshal.WriteByte(ptDest, j * bmDest.Stride + i * nOffset, CByte(((1 - yWeight) * top) + (yWeight * bottom)))
 
                     ' Top Row
-                    topRed = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + xx * nOffset + 1)
-                    topGrn = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + (xx + 1) * nOffset + 1)
-                    tRed = CByte(((1 - xWeight) * topRed) + (xWeight * topGrn))
+                    topLeft = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + xx * nOffset + 1)
+                    topRight = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + (xx + 1) * nOffset + 1)
+                    top = CByte(((1 - xWeight) * topLeft) + (xWeight * topRight))
 
                     ' Bottom Row
-                    botRed = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + xx * nOffset + 1)
-                    botGrn = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + (xx + 1) * nOffset + 1)
-                    bRed = CByte(((1 - xWeight) * botRed) + (xWeight * botGrn))
-                    System.Runtime.InteropServices.Marshal.WriteByte(ptDest, j * bmDest.Stride + i * nOffset + 1, CByte(((1 - yWeight) * tRed) + (yWeight * bRed)))
+                    bottomLeft = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + xx * nOffset + 1)
+                    bottomRight = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + (xx + 1) * nOffset + 1)
+                    bottom = CByte(((1 - xWeight) * bottomLeft) + (xWeight * bottomRight))
+                    System.Runtime.InteropServices.Marshal.WriteByte(ptDest, j * bmDest.Stride + i * nOffset + 1, CByte(((1 - yWeight) * top) + (yWeight * bottom)))
 
                     ' Top Row
-                    topRed = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + xx * nOffset + 2)
-                    topGrn = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + (xx + 1) * nOffset + 2)
-                    tRed = CByte(((1 - xWeight) * topRed) + (xWeight * topGrn))
+                    topLeft = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + xx * nOffset + 2)
+                    topRight = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, yy * bmSrc.Stride + (xx + 1) * nOffset + 2)
+                    top = CByte(((1 - xWeight) * topLeft) + (xWeight * topRight))
 
                     ' Bottom Row
-                    botRed = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + xx * nOffset + 2)
-                    botGrn = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + (xx + 1) * nOffset + 2)
-                    bRed = CByte(((1 - xWeight) * botRed) + (xWeight * botGrn))
-                    System.Runtime.InteropServices.Marshal.WriteByte(ptDest, j * bmDest.Stride + i * nOffset + 2, CByte(((1 - yWeight) * tRed) + (yWeight * bRed)))
+                    bottomLeft = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + xx * nOffset + 2)
+                    bottomRight = System.Runtime.InteropServices.Marshal.ReadByte(ptSrc, (yy + 1) * bmSrc.Stride + (xx + 1) * nOffset + 2)
+                    bottom = CByte(((1 - xWeight) * bottomLeft) + (xWeight * bottomRight))
+                    System.Runtime.InteropServices.Marshal.WriteByte(ptDest, j * bmDest.Stride + i * nOffset + 2, CByte(((1 - yWeight) * top) + (yWeight * bottom)))
 
                 End If
 

@@ -43,7 +43,7 @@ Public Class Fenvira_ListBox_Thumbnail
         If e.Index > -1 And e.Index < Me.Items.Count Then
             ' The image is loaded first, so a missing or broken file throws before anything else is
             ' made. The row is composed off-screen at the item's size and then copied in one draw.
-            Dim NS As Image = System.Drawing.Image.FromFile(Me.Items(e.Index).ToString)
+            Dim sourceImage As Image = System.Drawing.Image.FromFile(Me.Items(e.Index).ToString)
             Dim destImage As New Bitmap(e.Bounds.Width, e.Bounds.Height)
             Dim storeX As Integer = 0 : Dim storeY As Integer = 0
             Dim g As Graphics = Graphics.FromImage(destImage)
@@ -55,8 +55,8 @@ Public Class Fenvira_ListBox_Thumbnail
                 g.FillRectangle(SystemBrushes.Window, 0, 0, destImage.Width, destImage.Height)
             End If
             g.DrawRectangle(SystemPens.Control, 0, 0, destImage.Width, destImage.Height)
-            Dim Imwdt As Integer = NS.Width
-            Dim Imhgt As Integer = NS.Height
+            Dim Imwdt As Integer = sourceImage.Width
+            Dim Imhgt As Integer = sourceImage.Height
             ' Keeps 6 pixels of height spare. For example, a 1600x1200 image in a 300x100 row is
             ' first fitted to 300x225, then to 125x94.
             ImageResize(Imwdt, Imhgt, destImage.Width, destImage.Height - 6)
@@ -65,14 +65,14 @@ Public Class Fenvira_ListBox_Thumbnail
             ' = 3.
             storeY += destImage.Height / 2 - newImage.Height / 2
             storeX += destImage.Width / 2 - newImage.Width / 2
-            NS.GetThumbnailImage(Imwdt, Imhgt, AddressOf CallbackAbort, System.IntPtr.Zero).Dispose()
-            g.DrawImage(NS, storeX, storeY - 0, Imwdt, Imhgt)
+            sourceImage.GetThumbnailImage(Imwdt, Imhgt, AddressOf CallbackAbort, System.IntPtr.Zero).Dispose()
+            g.DrawImage(sourceImage, storeX, storeY - 0, Imwdt, Imhgt)
             e.Graphics.DrawImage(destImage, e.Bounds.Left, e.Bounds.Top)
             ' This runs for every visible row on each repaint, so everything created for the row
             ' is released before returning.
             g.Dispose()
             destImage.Dispose()
-            NS.Dispose()
+            sourceImage.Dispose()
             newImage.Dispose()
         End If
     End Sub

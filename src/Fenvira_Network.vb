@@ -14,7 +14,7 @@ Public Class Fenvira_Network
     ''' </summary>
     Private Declare Unicode Function NetMessageBufferSend Lib "netapi32.dll" (ByVal servername As String, ByVal msgname As String, ByVal fromname As String, ByVal buf() As Byte, ByVal len As UInteger) As Integer
 
-    Private Function SendMessage(ByVal message() As Byte, ByVal Machine As Object) As Integer
+    Private Function SendNetMessage(ByVal message() As Byte, ByVal Machine As Object) As Integer
         Dim retval As Integer
         Dim servername As String = Nothing
         Dim msgname As String = CStr(Machine)
@@ -28,7 +28,7 @@ Public Class Fenvira_Network
     Public Function Fenvira_NetSend(ByVal ComputerName As String, ByVal Message As String) As NetSendResult
         Dim Res As Integer
         ' The buffer is UTF-16 to match the Unicode declaration, so "Hi" becomes 4 bytes.
-        Res = SendMessage(System.Text.Encoding.Unicode.GetBytes(Message), ComputerName)
+        Res = SendNetMessage(System.Text.Encoding.Unicode.GetBytes(Message), ComputerName)
         ' Zero is the API's success code. Every other status collapses into UnknowError, so
         ' the specific code is lost.
         If Res = 0 Then

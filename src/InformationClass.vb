@@ -182,8 +182,8 @@ Public Class InformationClass
 
     Public ReadOnly Property OSUpTime() As String
         Get
-            Dim rHours, rMins, rSecs, rMSecs, intRemainder As Integer, intTickCount As Long
-            Dim strHours As String = "", strMins As String = "", strSecs As String = "", strMSecs As String = ""
+            Dim rDays, rHours, rMins, rSecs, intRemainder As Integer, intTickCount As Long
+            Dim strDays As String = "", strHours As String = "", strMins As String = "", strSecs As String = ""
 
             Try
                 Application.DoEvents()
@@ -193,24 +193,24 @@ Public Class InformationClass
                 ' Each loop body runs once: Mod leaves a remainder below its divisor, so the exit
                 ' test holds on the first pass.
                 Do
-                    ' 86400000 ms is one day, so rHours counts days. The later steps take hours
+                    ' 86400000 ms is one day. The later steps take hours
                     ' (3600000), minutes (60000) and seconds (1000) from the remainder.
-                    rHours = Int(intTickCount / 86400000)
+                    rDays = Int(intTickCount / 86400000)
                     intRemainder = intTickCount Mod 86400000
                 Loop Until intRemainder <= 86400000
 
                 Do
-                    rMins = Int(intRemainder / 3600000)
+                    rHours = Int(intRemainder / 3600000)
                     intRemainder = intRemainder Mod 3600000
                 Loop Until intRemainder <= 3600000
 
                 Do
-                    rSecs = Int(intRemainder / 60000)
+                    rMins = Int(intRemainder / 60000)
                     intRemainder = intRemainder Mod 60000
                 Loop Until intRemainder <= 60000
 
                 Do
-                    rMSecs = Int(intRemainder / 1000)
+                    rSecs = Int(intRemainder / 1000)
                     intRemainder = intRemainder Mod 1000
                 Loop Until intRemainder <= 1000
 
@@ -218,42 +218,42 @@ Public Class InformationClass
                 ' field is dropped when zero and space-padded to two places. Three or more digits
                 ' match no branch and leave that field empty.
                 Dim strResult As String
+                'days
+                If rDays = 0 Then
+                    strDays = ""
+                ElseIf Trim(rDays).Length = 1 Then
+                    strDays = " " & Trim(rDays) & ":"
+                ElseIf Trim(rDays).Length = 2 Then
+                    strDays = Trim(rDays) & ":"
+                End If
                 'hours
-                If rHours = 0 Then
+                If rHours = 0 And rDays = 0 Then
+                    ' This field is dropped only when the first field is also zero. Otherwise a
+                    ' zero shows as "00:" so the parts stay aligned.
                     strHours = ""
                 ElseIf Trim(rHours).Length = 1 Then
-                    strHours = " " & Trim(rHours) & ":"
+                    strHours = "0" & Trim(rHours) & ":"
                 ElseIf Trim(rHours).Length = 2 Then
                     strHours = Trim(rHours) & ":"
                 End If
                 'mins
-                If rMins = 0 And rHours = 0 Then
-                    ' This field is dropped only when the first field is also zero. Otherwise a
-                    ' zero shows as "00:" so the parts stay aligned.
-                    strMins = ""
+                If rMins = 0 Then
+                    ' This field always appears, so even a very short uptime reads as "00:ss".
+                    strMins = "00:"
                 ElseIf Trim(rMins).Length = 1 Then
                     strMins = "0" & Trim(rMins) & ":"
                 ElseIf Trim(rMins).Length = 2 Then
                     strMins = Trim(rMins) & ":"
                 End If
-                'secs
                 If rSecs = 0 Then
-                    ' This field always appears, so even a very short uptime reads as "00:ss".
-                    strSecs = "00:"
+                    strSecs = "00"
                 ElseIf Trim(rSecs).Length = 1 Then
-                    strSecs = "0" & Trim(rSecs) & ":"
+                    strSecs = "0" & Trim(rSecs)
                 ElseIf Trim(rSecs).Length = 2 Then
-                    strSecs = Trim(rSecs) & ":"
-                End If
-                If rMSecs = 0 Then
-                    strMSecs = "00"
-                ElseIf Trim(rMSecs).Length = 1 Then
-                    strMSecs = "0" & Trim(rMSecs)
-                ElseIf Trim(rMSecs).Length = 2 Then
-                    strMSecs = Trim(rMSecs)
+                    strSecs = Trim(rSecs)
                 End If
 
-                strResult = strHours & strMins & strSecs & strMSecs
+                strResult = strDays & strHours & strMins & strSecs
                 Return strResult
 
             Catch ex As Exception

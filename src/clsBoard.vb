@@ -38,12 +38,12 @@ Public Class clsBoard
         Dim intApointY As Integer
 
         Dim intApoint As Integer() = {0, 0}
-        Dim intRandomAssender As Integer
+        Dim intRandomTieBreak As Integer
         Dim randnum As System.Random
 
         randnum = New System.Random
 
-        intRandomAssender = randnum.Next(0, 2)
+        intRandomTieBreak = randnum.Next(0, 2)
 
         intScore = 0
         intPoint = 0
@@ -100,7 +100,7 @@ Public Class clsBoard
                     ' With 0, only a strictly higher score replaces the choice, so the first best
                     ' square in scan order wins. With 1, ties also replace it, so the last one
                     ' wins.
-                    If intRandomAssender = 0 Then
+                    If intRandomTieBreak = 0 Then
                         If intPossibleScore > intScore Then
                             intScore = intPossibleScore
                             intApoint(0) = intX
@@ -109,7 +109,7 @@ Public Class clsBoard
                     End If
 
 
-                    If intRandomAssender = 1 Then
+                    If intRandomTieBreak = 1 Then
                         If intPossibleScore >= intScore Then
                             intScore = intPossibleScore
                             intApoint(0) = intX

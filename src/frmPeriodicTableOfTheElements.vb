@@ -106,11 +106,11 @@ Partial Public Class frmPeriodicTableOfTheElements
             n = btn.Tag
 
             ' VB gives the upper bound, so these arrays hold 11 and 21 slots.
-            Dim strPropsToSearch(10) As Object
-            Dim strResults(20) As Object
+            Dim EInfoArr(10) As Object
+            Dim EColorArr(20) As Object
 
             Dim p As New PTable
-            p.GetList_EData(strPropsToSearch, strResults, btn.Tag)
+            p.GetList_EData(EInfoArr, EColorArr, btn.Tag)
 
             PT_Info(n)
 

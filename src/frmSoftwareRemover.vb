@@ -1,5 +1,5 @@
 Public Class frmSoftwareRemover
-    Dim str As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
+    Dim UninstallKeyPath As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
     Dim xkey As String
     Dim MainApplist As New ArrayList
     Dim Main_app_list As New ArrayList
@@ -55,7 +55,7 @@ Public Class frmSoftwareRemover
         Dim RegKey, regsubkey As Microsoft.Win32.RegistryKey
         Dim SubKeyNames As [String]()
         Try
-            regsubkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(str)
+            regsubkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallKeyPath)
             SubKeyNames = regsubkey.GetSubKeyNames()
 
             ' The loop variable is the xkey field, which Populate_Array stores as the entry's key.

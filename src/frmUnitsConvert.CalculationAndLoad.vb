@@ -2,12 +2,12 @@ Partial Public Class frmUnitsConvert
 	Inherits System.Windows.Forms.Form
 
 	''' <summary>
-	''' For measurement tabs Meters is the unit's factor to the tab's base unit; on the
+	''' For measurement tabs Factor is the unit's factor to the tab's base unit; on the
 	''' number-system tab it holds the radix instead.
 	''' </summary>
 	Private Class MyListViewItem
 		Inherits ListViewItem
-		Property Meters As Decimal
+		Property Factor As Decimal
 	End Class
 
 	''' <summary>
@@ -20,16 +20,16 @@ Partial Public Class frmUnitsConvert
 	 ByVal MyTextBox As Fenvira_TextBox)
 
 		Try
-			Dim intNumber As Integer = 0
+			Dim intSourceRadix As Integer = 0
 			'Determine the selected item in the combobox
-			'Get the base from the listview subitem
+			'Get the base from the listview item
 			Try
 				' Rows are matched to the combo text by name, so names must be unique; the first
-				' match wins. If nothing matches, intNumber stays 0 and is still passed on as the
+				' match wins. If nothing matches, intSourceRadix stays 0 and is still passed on as the
 				' source base.
 				For Each FoundUnit As MyListViewItem In MyLVW.Items
 					If FoundUnit.Text = MyComboBox.Text Then
-						intNumber = Convert.ToInt32(FoundUnit.Meters)
+						intSourceRadix = Convert.ToInt32(FoundUnit.Factor)
 						Exit For
 					Else
 						Continue For
@@ -41,8 +41,8 @@ Partial Public Class frmUnitsConvert
 					' row as overflow.
 					Try
 						Dim Maths As New Fenvira_Maths
-						Dim xLong As Long = Maths.Fenvira_NumericSystems_Any2Dec(MyTextBox.Text, intNumber)
-						Dim strResult As String = Maths.Fenvira_NumericSystems_Dec2Any(xLong, Convert.ToInt16(foundUnit.Meters))
+						Dim lngValue As Long = Maths.Fenvira_NumericSystems_Any2Dec(MyTextBox.Text, intSourceRadix)
+						Dim strResult As String = Maths.Fenvira_NumericSystems_Dec2Any(lngValue, Convert.ToInt16(foundUnit.Factor))
 
 						' Number-system rows have no symbol column, so the result sits in
 						' SubItems(1), not SubItems(2).
@@ -69,7 +69,7 @@ Partial Public Class frmUnitsConvert
 	 ByVal TheListviewControl As Fenvira_ListView, _
 	 ByVal TheComboBoxControl As Fenvira_ComboBox, _
 	 ByVal Name As String, _
-	 ByVal Meters As Double)
+	 ByVal Radix As Double)
 
 		Try
 
@@ -77,7 +77,7 @@ Partial Public Class frmUnitsConvert
 			Dim litem As New MyListViewItem
 			litem.Text = Name
 			litem.SubItems.Add(GetText("Not available", "Μη διαθέσιμο"))
-			litem.Meters = CDec(Meters)
+			litem.Factor = CDec(Radix)
 			TheListviewControl.Items.Add(litem)
 		Catch ex As Exception
 			HandleException(ex)
@@ -164,7 +164,7 @@ Partial Public Class frmUnitsConvert
 	 ByVal TheComboBoxControl As Fenvira_ComboBox, _
 	 ByVal Name As String, _
 	 ByVal Symbol As String, _
-	 ByVal Meters As Decimal)
+	 ByVal Factor As Decimal)
 
 		Try
 			TheComboBoxControl.Items.Add(Name)
@@ -172,7 +172,7 @@ Partial Public Class frmUnitsConvert
 			litem.Text = Name
 			litem.SubItems.Add(Symbol)
 			litem.SubItems.Add(GetText("Not available", "Μη διαθέσιμο"))
-			litem.Meters = Meters
+			litem.Factor = Factor
 			TheListviewControl.Items.Add(litem)
 		Catch ex As Exception
 			HandleException(ex)
@@ -189,7 +189,7 @@ Partial Public Class frmUnitsConvert
 		Try
 			Dim dSize As Decimal = 0
 			'Determine the selected item in the combobox
-			'Get the base from the listview subitem
+			'Get the base from the listview item
 			Try
 
 				' If no row matches, dSize stays 0 and every row shows 0.
@@ -197,7 +197,7 @@ Partial Public Class frmUnitsConvert
 					If FoundUnit.Text = MyComboBox.Text Then
 						' CDec parses with the current culture. The entry is scaled to the base
 						' unit: input 2 in a unit with factor 1000 gives 2000.
-						dSize = CDec(MyTextBox.Text) * FoundUnit.Meters
+						dSize = CDec(MyTextBox.Text) * FoundUnit.Factor
 						Exit For
 					Else
 						Continue For
@@ -209,7 +209,7 @@ Partial Public Class frmUnitsConvert
 						' Dividing by each row's factor gives that unit's value: 2000 / 1 = 2000
 						' and 2000 / 1000 = 2. A zero factor or a Double overflow marks only that
 						' row.
-						foundUnit.SubItems(2).Text = FormatNumber(Convert.ToDouble(dSize / foundUnit.Meters))
+						foundUnit.SubItems(2).Text = FormatNumber(Convert.ToDouble(dSize / foundUnit.Factor))
 					Catch ex As Exception
 						foundUnit.SubItems(2).Text = GetText("Overflow", "Υπερχείλιση")
 					End Try

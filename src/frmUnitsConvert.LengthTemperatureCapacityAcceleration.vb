@@ -110,7 +110,7 @@ Partial Public Class frmUnitsConvert
 			' The conversion runs in two passes. The first turns the entered value into Celsius,
 			' and the second derives every row from that Celsius value. If no row name equals the
 			' combo text, this stays 0 and all rows show the values for 0 °C.
-			Dim dblResult As Decimal = 0
+			Dim decCelsius As Decimal = 0
 
 
 			Try
@@ -122,18 +122,18 @@ Partial Public Class frmUnitsConvert
 
 						Select Case oItem.SubItems(1).Text
 							Case "°C"
-								dblResult = CDec(txtTemperatureValue.Text)
+								decCelsius = CDec(txtTemperatureValue.Text)
 							Case "°F"
 								' Fahrenheit to Celsius: subtract 32, then scale by 5/9. Example:
 								' 212 °F gives (212 - 32) * 5 / 9 = 100 °C.
-								dblResult = ((CDec(txtTemperatureValue.Text) - 32) * 5) / 9
+								decCelsius = ((CDec(txtTemperatureValue.Text) - 32) * 5) / 9
 							Case "K"
-								dblResult = CDec(txtTemperatureValue.Text) - 273.15D
+								decCelsius = CDec(txtTemperatureValue.Text) - 273.15D
 							Case "°R"
 								' Rankin has the Fahrenheit step size from absolute zero, so 5/9
 								' turns it into kelvin, then the 273.15 offset gives Celsius.
 								' Example: 671.67 °R gives 373.15 K, which is 100 °C.
-								dblResult = ((CDec(txtTemperatureValue.Text) * 5) / 9) - 273.15D
+								decCelsius = ((CDec(txtTemperatureValue.Text) * 5) / 9) - 273.15D
 
 						End Select
 						Exit For
@@ -151,13 +151,13 @@ Partial Public Class frmUnitsConvert
 							Case "°C"
 								' The Decimal result is converted implicitly to text using the
 								' current culture's number format.
-								oItem.SubItems(2).Text = dblResult
+								oItem.SubItems(2).Text = decCelsius
 							Case "°F"
-								oItem.SubItems(2).Text = (dblResult * 9 / 5) + 32
+								oItem.SubItems(2).Text = (decCelsius * 9 / 5) + 32
 							Case "K"
-								oItem.SubItems(2).Text = dblResult + 273.15D
+								oItem.SubItems(2).Text = decCelsius + 273.15D
 							Case "°R"
-								oItem.SubItems(2).Text = ((dblResult + 273.15D) * 9 / 5)
+								oItem.SubItems(2).Text = ((decCelsius + 273.15D) * 9 / 5)
 						End Select
 
 					Catch ex As Exception
