@@ -65,13 +65,13 @@ Public Class Fenvira_ComboBox_DiskDrives
             If Microsoft.VisualBasic.Strings.Right(driveName, 1) = "\" Then driveName = Microsoft.VisualBasic.Strings.Left(driveName, Len(driveName) - 1) 'Getting the disk type wants a trimmed
             'name
             Select Case GetDiskType(driveName)
-                Case 2
+                Case Fenvira_Disks.DiskTypesEnumerator.DRIVE_REMOVABLE
                     DriveImageIndex = 0
-                Case 3
+                Case Fenvira_Disks.DiskTypesEnumerator.DRIVE_FIXED
                     DriveImageIndex = 1
-                Case 4
+                Case Fenvira_Disks.DiskTypesEnumerator.DRIVE_REMOTE
                     DriveImageIndex = 3
-                Case 5
+                Case Fenvira_Disks.DiskTypesEnumerator.DRIVE_CDROM
                     DriveImageIndex = 2
                 Case Else
                     DriveImageIndex = 4

@@ -221,18 +221,18 @@ Public Class Fenvira_ListView
         'This structure will contain information about the file
         Dim fInfo As New SHFILEINFO()
         'Get a handle to the small-icon sytem image list and set it as the image list for the ListView
-        For CacheSize As Short = 0 To 1
+        For IconSize As Short = 0 To 1
             'This call to SHGetFileInfo uses a special flag "SHGFI_SYSICONINDEX" which instructs 
             '  the function to return system image list SmallImageListHandle
             '  One other thing to note... we do not need to do anything with the normal return value
             '  of the function, the & the function fills in the value for us inside struct fInfo               
-            inSysIMageList(CacheSize) = SHGetFileInfo(Nothing, 0, fInfo, Marshal.SizeOf(fInfo), 16384 Or CacheSize)
-            ' 16384 is SYSICONINDEX; adding the loop value adds SMALLICON (1) on the second pass.
+            inSysIMageList(IconSize) = SHGetFileInfo(Nothing, 0, fInfo, Marshal.SizeOf(fInfo), SHGFI.SYSICONINDEX Or IconSize)
+            ' Adding the loop value adds SMALLICON (1) on the second pass.
             ' So pass 0 fetches the large list and pass 1 the small one, each set with the
             ' matching wParam. Because the list view then uses the shell's own lists, icon indexes
             ' from SHGetFileInfo work directly as item image indexes.
-            SendMessage(Me.Handle, LVM_SETIMAGELIST, CacheSize, inSysIMageList(CacheSize))
-        Next CacheSize
+            SendMessage(Me.Handle, LVM_SETIMAGELIST, IconSize, inSysIMageList(IconSize))
+        Next IconSize
 
         'Builds a list of all the files
         Dim L_List() As String = System.IO.Directory.GetFiles(ThePath)

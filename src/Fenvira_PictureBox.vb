@@ -145,7 +145,7 @@ Public Class Fenvira_PictureBox
             ' Only the first dropped file is loaded. A file that is not an image raises an error
             ' that is shown in a message box. Image.FromFile keeps the file open while the image
             ' is in use.
-            Dim files() As String = DirectCast(e.Data.GetData("FileDrop", False), String())
+            Dim files() As String = DirectCast(e.Data.GetData(DataFormats.FileDrop, False), String())
             Image = Image.FromFile(files(0))
         Catch ex As Exception
             MsgBox(ex.ToString)

@@ -191,26 +191,26 @@ Public Class Fenvira_RegionalInformations
 
     Function Fenvira_GetLocalInformation_ActiveWindow() As Fenvira_LocalInformation
         Dim ProcessID As Integer
-        Dim WindowID As Integer
+        Dim ThreadID As Integer
         ' GetWindowThreadProcessId returns the ID of the thread that created the window; the
         ' process ID it writes is not used. The foreground window can belong to another
         ' process, whose layout may differ from this one.
-        WindowID = GetWindowThreadProcessId(GetForegroundWindow(), ProcessID)
-        Return Fenvira_GetLocalInformation_FromWindowID(WindowID)
+        ThreadID = GetWindowThreadProcessId(GetForegroundWindow(), ProcessID)
+        Return Fenvira_GetLocalInformation_FromWindowID(ThreadID)
 
     End Function
 
     Function Fenvira_GetLocalInformation_FromWindowHandle(ByVal WindowHandle As Integer) As Fenvira_LocalInformation
         Dim ProcessID As Integer
-        Dim WindowID As Integer
+        Dim ThreadID As Integer
         ' The lookup needs the ID of the thread that created the window, not the handle
         ' itself.
-        WindowID = GetWindowThreadProcessId(WindowHandle, ProcessID)
-        Return Fenvira_GetLocalInformation_FromWindowID(WindowID)
+        ThreadID = GetWindowThreadProcessId(WindowHandle, ProcessID)
+        Return Fenvira_GetLocalInformation_FromWindowID(ThreadID)
     End Function
 
 
-    Function Fenvira_GetLocalInformation_FromWindowID(ByVal WindowID As Integer) As Fenvira_LocalInformation
+    Function Fenvira_GetLocalInformation_FromWindowID(ByVal ThreadID As Integer) As Fenvira_LocalInformation
         Dim idCurLayout As Integer
         Dim LocaleID As Integer
         ' Starting from Nothing means every string field stays Nothing when no layout or
@@ -218,17 +218,15 @@ Public Class Fenvira_RegionalInformations
         Fenvira_GetLocalInformation_FromWindowID = Nothing
         Fenvira_GetLocalInformation_FromWindowID.Language = Fenvira_Language.Unknown
         ' A thread ID of 0 asks for the calling thread's layout.
-        idCurLayout = GetKeyboardLayout(WindowID)
+        idCurLayout = GetKeyboardLayout(ThreadID)
         ' The layout arrives as a signed Integer, so a layout with its top bit set is negative;
         ' only zero means no layout.
         If idCurLayout <> 0 Then
             LocaleID = LoWord(idCurLayout) '// Language Code
             If LocaleID <> 0 Then
-                ' &H1 is LOCALE_ILANGUAGE, so this holds the language ID as hex text, such as
-                ' "0409".
-                Fenvira_GetLocalInformation_FromWindowID.KeyboardLanguageCode = GetUserLocaleInfo(LocaleID, &H1)
-                ' &H6 is LOCALE_SCOUNTRY, the same value as the constant above.
-                Fenvira_GetLocalInformation_FromWindowID.LocalizedOrCountryRegion = GetUserLocaleInfo(LocaleID, &H6)
+                ' This holds the language ID as hex text, such as "0409".
+                Fenvira_GetLocalInformation_FromWindowID.KeyboardLanguageCode = GetUserLocaleInfo(LocaleID, LOCALE_ILANGUAGE)
+                Fenvira_GetLocalInformation_FromWindowID.LocalizedOrCountryRegion = GetUserLocaleInfo(LocaleID, LOCALE_SCOUNTRY)
                 Fenvira_GetLocalInformation_FromWindowID.EnglishCountryOrRegion =
                     GetUserLocaleInfo(LocaleID, LOCALE_SENGCOUNTRY)
                 Fenvira_GetLocalInformation_FromWindowID.EnglishName = GetUserLocaleInfo(LocaleID, LOCALE_SENGLANGUAGE)
@@ -236,8 +234,8 @@ Public Class Fenvira_RegionalInformations
                     GetUserLocaleInfo(LocaleID, LOCALE_SISO3166CTRYNAME)
                 Fenvira_GetLocalInformation_FromWindowID.AbbreiationLanguageISO639 =
                     GetUserLocaleInfo(LocaleID, LOCALE_SISO639LANGNAME)
-                ' &H3 is LOCALE_SABBREVLANGNAME, a three-letter name such as "ENU".
-                Fenvira_GetLocalInformation_FromWindowID.AbreviationLanguage3Chars = GetUserLocaleInfo(LocaleID, &H3)
+                ' A three-letter name such as "ENU".
+                Fenvira_GetLocalInformation_FromWindowID.AbreviationLanguage3Chars = GetUserLocaleInfo(LocaleID, LOCALE_SABBREVLANGNAME)
                 ' Compared against the two-letter codes "en" and "el"; an empty result from a
                 ' failed lookup falls through to Unknown.
                 Select Case Fenvira_GetLocalInformation_FromWindowID.AbbreiationLanguageISO639

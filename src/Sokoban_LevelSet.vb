@@ -82,12 +82,10 @@ Public Class Sokoban_LevelSet
         Dim levelLine As String
         ' Indexed (column, row), the reverse order of MyLevel's (level, row), with x from 0 to 15
         ' and y from 0 to 13.
-        Dim cFieldTypes(16, 14) As ItemType
+        Dim cFieldTypes(levelWidth, levelHeight) As ItemType
         Dim WallpieceFound As Boolean
 
-        ' The bounds 13 and 15 stand for levelHeight - 1 and levelWidth - 1 and must change
-        ' together with those constants.
-        For y = 0 To 13
+        For y = 0 To levelHeight - 1
             ' Map strings are indexed from 0, so level number 1 reads MyLevel(0, y). Every one of
             ' the 14 rows must have been assigned: an unassigned entry is Nothing, and reading its
             ' Length throws a NullReferenceException.
@@ -97,7 +95,7 @@ Public Class Sokoban_LevelSet
             ' own. A row with no '#' at all comes out entirely Space.
             WallpieceFound = False
             'loop column (x) from 0 to 15
-            For x = 0 To 15
+            For x = 0 To levelWidth - 1
 
                 ' Rows shorter than 16 characters are padded with Space, so map strings may stop
                 ' at their last wall. Characters beyond column 15 are never read. A blank written
