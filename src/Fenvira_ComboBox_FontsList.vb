@@ -70,7 +70,7 @@ Public Class Fenvira_ComboBox_FontsList
             Next ff
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -144,7 +144,7 @@ Public Class Fenvira_ComboBox_FontsList
                 MyBase.Font = CType(conv.ConvertFromString(Text), Font)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -85,10 +85,9 @@ Public Class Fenvira_Disks
     ''' </summary>
     Public Sub Fenvira_OpenCDTray()
 
-        Dim lResult As Long
-        ' The MCI result code is kept but never inspected, so a missing or busy drive raises no
+        ' The MCI result code is discarded, so a missing or busy drive raises no
         ' error. This form targets the default cdAudio device.
-        lResult = mciSendString("set cdAudio door open", 0, 0, 0)
+        mciSendString("set cdAudio door open", 0, 0, 0)
 
     End Sub
 
@@ -103,10 +102,9 @@ Public Class Fenvira_Disks
     ''' </remarks>
     Public Sub Fenvira_OpenCDTrayWithName(ByVal DeviceName As String)
 
-        Dim lResult As Long
         ' Pass the drive letter alone because the colon is appended here. "E" gives "set
         ' cdAudio!E: door open", while "E:" would give "E::".
-        lResult = mciSendString("set cdAudio!" & DeviceName & ": door open", 0, 0, 0)
+        mciSendString("set cdAudio!" & DeviceName & ": door open", 0, 0, 0)
 
     End Sub
 
@@ -115,8 +113,7 @@ Public Class Fenvira_Disks
     ''' </summary>
     Public Sub Fenvira_CloseCDTray()
 
-        Dim lResult As Long
-        lResult = mciSendString("set cdAudio door Closed", 0, 0, 0)
+        mciSendString("set cdAudio door Closed", 0, 0, 0)
 
     End Sub
 
@@ -128,10 +125,9 @@ Public Class Fenvira_Disks
     ''' </param>
     Public Sub Fenvira_CloseCDTrayWithName(ByVal DeviceName As String)
 
-        Dim lResult As Long
         ' As with opening, DeviceName must be a bare letter such as "E", since the colon is added
         ' here.
-        lResult = mciSendString("set cdAudio!" & DeviceName & ": door Closed", 0, 0, 0)
+        mciSendString("set cdAudio!" & DeviceName & ": door Closed", 0, 0, 0)
 
     End Sub
 

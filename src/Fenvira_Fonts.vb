@@ -27,7 +27,6 @@ Public Class Fenvira_Fonts
         mycoll = fonts.Families
 
         'performing loop to build the collection
-        i = 0
         For i = 0 To mycoll.Length - 1
             ' Only the family name strings are stored, and the VB Collection is 1-based, so the
             ' first name is my_col(1).

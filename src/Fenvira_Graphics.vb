@@ -32,8 +32,6 @@ Public Class Fenvira_Graphics
         Dim stream As IO.MemoryStream = New IO.MemoryStream()
         img.Save(stream, Imaging.ImageFormat.Png)
 
-        ReDim bytes(stream.Length)
-
         bytes = stream.ToArray
 
         Dim sbBytes As New System.Text.StringBuilder
@@ -646,7 +644,7 @@ Public Class Fenvira_Graphics
     ''' <summary>
     ''' Table-based gamma per channel: entry i = 255 × (i/255)^(1/level), rounded. Level 1 is
     ''' identity, and level 2 maps 64 to 128. A negative level makes the i = 0 entry infinite, so
-    ''' CInt throws OverflowException.
+    ''' CByte throws OverflowException.
     ''' </summary>
     Function Filter_Gamma(ByVal TheImage As Image, ByVal levelR As Double, ByVal levelG As Double, ByVal levelB As Double) As Bitmap
 
@@ -662,9 +660,9 @@ Public Class Fenvira_Graphics
                 Dim blueGamma(255) As Byte
 
                 For i As Integer = 0 To 255
-                    redGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelR)), Byte)
-                    greenGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelG)), Byte)
-                    blueGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelB)), Byte)
+                    redGamma(i) = CByte(255.0 * Math.Pow((i / 255.0), 1.0 / levelR))
+                    greenGamma(i) = CByte(255.0 * Math.Pow((i / 255.0), 1.0 / levelG))
+                    blueGamma(i) = CByte(255.0 * Math.Pow((i / 255.0), 1.0 / levelB))
                 Next
 
                 Dim bmData As System.Drawing.Imaging.BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), _
@@ -701,9 +699,9 @@ Public Class Fenvira_Graphics
                 Dim blueGamma(255) As Byte
 
                 For i As Integer = 0 To 255
-                    redGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelR)), Byte)
-                    greenGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelG)), Byte)
-                    blueGamma(i) = CType(CInt(255.0 * Math.Pow((i / 255.0), 1.0 / levelB)), Byte)
+                    redGamma(i) = CByte(255.0 * Math.Pow((i / 255.0), 1.0 / levelR))
+                    greenGamma(i) = CByte(255.0 * Math.Pow((i / 255.0), 1.0 / levelG))
+                    blueGamma(i) = CByte(255.0 * Math.Pow((i / 255.0), 1.0 / levelB))
                 Next
 
                 Dim btm As Bitmap = New Bitmap(bmp.Width, bmp.Height, bmp.PixelFormat)
@@ -923,8 +921,7 @@ Public Class Fenvira_Graphics
             Next
         Next
 
-        Dim Done As Boolean = False
-        Done = Me.OffsetFilter(bmp, intPoints)
+        Me.OffsetFilter(bmp, intPoints)
 
         Return bmp
 
@@ -947,10 +944,6 @@ Public Class Fenvira_Graphics
         Dim bmp1Height As Integer = bmp.Height
         Dim floatPoints(bmp1Width, bmp1Height) As FloatPoint
         Dim intPoints(bmp1Width, bmp1Height) As Point
-        Dim Center As Point
-
-        Center.X = CType((bmp1Width / 2), Integer)
-        Center.Y = CType((bmp1Height / 2), Integer)
 
         For i As Integer = 0 To bmp1Width - 1
             For j As Integer = 0 To bmp1Height - 1
@@ -980,12 +973,10 @@ Public Class Fenvira_Graphics
             Next
         Next
 
-        Dim Done As Boolean = False
-
         If Smoothing = True Then
-            Done = Me.OffsetFilterAntiAlias(bmp, floatPoints)
+            Me.OffsetFilterAntiAlias(bmp, floatPoints)
         Else
-            Done = Me.OffsetFilterAbs(bmp, intPoints)
+            Me.OffsetFilterAbs(bmp, intPoints)
         End If
 
         Return bmp
@@ -1032,8 +1023,7 @@ Public Class Fenvira_Graphics
             Next
         Next
 
-        Dim Done As Boolean = False
-        Done = Me.OffsetFilter(bmp, intPoints)
+        Me.OffsetFilter(bmp, intPoints)
 
         Return bmp
     End Function

@@ -37,8 +37,7 @@ Public Class Fenvira_Multimedia_NotesPlayer
     Public Overloads Sub Fenvira_PlayNote(ByRef NoteBetween0And127 As Integer, ByRef VolumeBetween0And127 As Integer, ByVal ChannelBetween0And15 As Integer)
         Dim Message As Integer
         Message = &H90 + NoteBetween0And127 * &H100 + VolumeBetween0And127 * &H10000 + ChannelBetween0And15
-        Dim RetVal As Integer
-        RetVal = midiOutShortMsg(MIDIOutHandle, Message)
+        midiOutShortMsg(MIDIOutHandle, Message)
     End Sub
 
 
@@ -73,8 +72,7 @@ Public Class Fenvira_Multimedia_NotesPlayer
         ' channel 2 gives 40 * &H100 + &HC0 + 2 = &H28C2. The instrument applies to notes
         ' sent on that channel afterwards.
         Message = MusicalInstrument * &H100 + &HC0 + ChannelBetween0And15
-        Dim O As Integer
-        O = midiOutShortMsg(MIDIOutHandle, Message)
+        midiOutShortMsg(MIDIOutHandle, Message)
     End Sub
 
     ''' <summary>

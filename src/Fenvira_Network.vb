@@ -15,14 +15,12 @@ Public Class Fenvira_Network
     Private Declare Unicode Function NetMessageBufferSend Lib "netapi32.dll" (ByVal servername As String, ByVal msgname As String, ByVal fromname As String, ByVal buf() As Byte, ByVal len As UInteger) As Integer
 
     Private Function SendNetMessage(ByVal message() As Byte, ByVal Machine As Object) As Integer
-        Dim retval As Integer
         Dim servername As String = Nothing
         Dim msgname As String = CStr(Machine)
         Dim fromname As String = Nothing
         ' A null server name runs the send on the local computer; msgname is the target
         ' computer or user name.
-        retval = NetMessageBufferSend(servername, msgname, fromname, message, Convert.ToUInt32(message.Length))
-        Return retval
+        Return NetMessageBufferSend(servername, msgname, fromname, message, Convert.ToUInt32(message.Length))
     End Function
 
     Public Function Fenvira_NetSend(ByVal ComputerName As String, ByVal Message As String) As NetSendResult
@@ -54,13 +52,13 @@ Public Class Fenvira_Network
 
     Public ReadOnly Property Fenvira_ComputerName() As String
         Get
-            Return System.Environment.MachineName.ToString
+            Return System.Environment.MachineName
         End Get
     End Property
 
     Public ReadOnly Property Fenvira_UserName() As String
         Get
-            Return System.Environment.UserName.ToString
+            Return System.Environment.UserName
         End Get
     End Property
 

@@ -158,8 +158,7 @@ Public Class Fenvira_PictureBox
     Public Function Fenvira_LoadPictureFromFile(ByVal FileName As String) As Boolean
         Try
             ' On any load error it returns False and the current image stays.
-            Dim NewImage As Image = Image.FromFile(FileName)
-            Me.Image = NewImage
+            Me.Image = Image.FromFile(FileName)
             Return True
         Catch ex As Exception
             Return False

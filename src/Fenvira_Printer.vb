@@ -46,9 +46,7 @@ Public Class Fenvira_Printer
             '// We don't Have a Landscape Settings in Dialogue, so Just Set It Here
             pDiag.Document.DefaultPageSettings.Landscape = True
         End If
-        Dim Res As DialogResult
-        Res = pDiag.ShowDialog
-        If Res = OK Then
+        If pDiag.ShowDialog = OK Then
             Try
                 NewPrintDocument.Print()
             Catch ex As Exception

@@ -217,7 +217,6 @@ Public Class InformationClass
                 ' Example: 90061000 ms gives " 1:01:01:01" and 5000 ms gives "00:05". The first
                 ' field is dropped when zero and space-padded to two places. Three or more digits
                 ' match no branch and leave that field empty.
-                Dim strResult As String
                 'days
                 If rDays = 0 Then
                     strDays = ""
@@ -253,8 +252,7 @@ Public Class InformationClass
                     strSecs = Trim(rSecs)
                 End If
 
-                strResult = strDays & strHours & strMins & strSecs
-                Return strResult
+                Return strDays & strHours & strMins & strSecs
 
             Catch ex As Exception
                 Return ""

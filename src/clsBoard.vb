@@ -34,8 +34,6 @@ Public Class clsBoard
         Dim intPoint As Integer = 0
 
         Dim intPossibleScore As Integer = 0
-        Dim intApointX As Integer
-        Dim intApointY As Integer
 
         Dim intApoint As Integer() = {0, 0}
         Dim intRandomTieBreak As Integer

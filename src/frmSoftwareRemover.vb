@@ -53,7 +53,7 @@ Public Class frmSoftwareRemover
 
     Private Sub RegReader()
         Dim RegKey, regsubkey As Microsoft.Win32.RegistryKey
-        Dim SubKeyNames As [String]()
+        Dim SubKeyNames As String()
         Try
             regsubkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallKeyPath)
             SubKeyNames = regsubkey.GetSubKeyNames()
@@ -98,7 +98,7 @@ Public Class frmSoftwareRemover
         Dim x As Integer = 0
         Try
             For Each entry As Object In Main_app_list
-                Lstbox_App.Items.Add(CType(Main_app_list(x), Element).DisplayName).ToString()
+                Lstbox_App.Items.Add(CType(Main_app_list(x), Element).DisplayName)
                 x += 1
             Next
         Catch ex As Exception
