@@ -1,12 +1,8 @@
 Option Explicit On
 Option Strict On
 
-Imports System
 Imports System.ComponentModel
 Imports System.IO
-Imports System.Drawing
-Imports Microsoft.VisualBasic
-Imports System.Windows.Forms
 
 ''' <summary>
 ''' Combo box with helpers to fill it from a folder or a text file, save it, and move the selected

@@ -2,7 +2,6 @@ Option Explicit On
 Option Strict On
 
 Imports System.ComponentModel
-Imports System.Drawing
 
 ''' <summary>
 ''' Owner-drawn list of KnownColor names, each with a colour swatch. It shows either named

@@ -1,11 +1,6 @@
 Option Explicit On 
 Option Strict On
 
-Imports System
-Imports System.IO
-Imports System.Drawing
-Imports System.Windows.Forms
-
 
 ' ********************************************************************************************************************************************************************************
 ' Oggetto Fenvira_ComboBox_DiskDrives creato: 12/02/2001

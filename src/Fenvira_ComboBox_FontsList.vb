@@ -1,10 +1,7 @@
 Option Explicit On
 Option Strict On
 
-Imports System
 Imports System.ComponentModel
-Imports System.Drawing
-Imports System.Windows.Forms
 
 
 ' ********************************************************************************************************************************************************************************

@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 ''' <summary>
 ''' Disk queries and CD tray control through Win32 and MCI calls; none of these members report
 ''' failure to the caller.

@@ -1,4 +1,3 @@
-Imports System.Drawing
 Imports System.Drawing.Text
 ''' <summary>
 ''' Thin wrappers over System.Drawing for listing installed font families and loading a font from a

@@ -1,6 +1,4 @@
-Imports System.Drawing.Drawing2D
 Imports System.ComponentModel
-Imports System.Drawing
 
 ''' <summary>
 ''' User control that draws its own text turned about its centre. Every appearance setter below

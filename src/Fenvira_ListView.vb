@@ -1,5 +1,4 @@
 Imports System.Runtime.InteropServices
-Imports System.Drawing
 Imports System.ComponentModel
 
 ''' <summary>

@@ -1,5 +1,3 @@
-Imports LanbeTec.MainModule
-
 ''' <summary>
 ''' Sends MIDI short messages to the first output device, which is opened once per instance.
 ''' Every send goes through MIDIOutHandle, so the constructor has to set it before any play

@@ -1,10 +1,5 @@
-Imports System
-Imports System.IO
-Imports System.Runtime
-Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
 Imports System.Drawing.Imaging
-Imports System.Drawing.Drawing2D
 
 Public Class Fenvira_PictureBox
     Inherits PictureBox

@@ -1,9 +1,6 @@
 Imports System.ComponentModel
-Imports System.Windows.Forms
 Imports System.Windows.Forms.DialogResult
-Imports System.Drawing
 Imports System.Drawing.Printing
-Imports System.Drawing.Printing.PrinterSettings
 
 ''' <summary>
 ''' Prints one image per call on a single page, using the printer chosen in a PrintDialog

@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 ''' <summary>
 ''' Reads locale details for the keyboard layout active in a given thread, using
 ''' GetKeyboardLayout and GetLocaleInfo.

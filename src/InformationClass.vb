@@ -1,5 +1,3 @@
-Imports Microsoft.VisualBasic.logging
-Imports Microsoft.VisualBasic.devices
 Imports System.Management
 
 ''' <summary>

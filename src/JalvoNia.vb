@@ -1,11 +1,7 @@
 Option Explicit On
 Option Strict On
 
-Imports System
 Imports System.ComponentModel
-Imports System.Drawing
-Imports Microsoft.VisualBasic
-Imports System.Windows.Forms
 
 ''' <summary>
 ''' Button whose BackColor switches between two colours on Enter and Leave.

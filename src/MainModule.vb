@@ -1,4 +1,3 @@
-Imports Microsoft.Win32
 Imports System.Runtime.InteropServices
 
 Module MainModule

@@ -1,5 +1,4 @@
 Imports system.IO
-Imports System.Runtime.Serialization.Formatters.Binary
 
 
 Partial Public Class frmEnglishGreekDictionary

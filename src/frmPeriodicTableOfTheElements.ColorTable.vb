@@ -1,6 +1,3 @@
-Imports System.IO.IsolatedStorage
-Imports System.Drawing.Printing
-
 Partial Public Class frmPeriodicTableOfTheElements
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,3 @@
-Imports Microsoft.VisualBasic
-Imports System.Math
-Imports System.Array
-
 Partial Public Class frmPeriodicTableOfTheElements
     Inherits System.Windows.Forms.Form
 

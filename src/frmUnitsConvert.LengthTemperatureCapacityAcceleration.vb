@@ -1,6 +1,3 @@
-Imports System.Math
-Imports Microsoft.Win32
-
 Partial Public Class frmUnitsConvert
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,3 @@
-Imports LanbeTec.MainModule
-
 Partial Public Class frmUnitsConvert
     Inherits System.Windows.Forms.Form
 

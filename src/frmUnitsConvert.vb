@@ -1,17 +1,3 @@
-Imports System
-Imports System.IO.Path
-Imports System.Net.IPAddress
-Imports System.Math
-Imports System.Windows.Forms
-Imports System.Management
-Imports Microsoft.Win32
-Imports System.Drawing
-Imports System.Runtime.Serialization.Formatters.Soap
-Imports System.Runtime.Serialization.Formatters.Binary
-Imports System.Data.OleDb
-Imports System.Security
-Imports System.Security.Cryptography
-
 Partial Public Class frmUnitsConvert
     Inherits System.Windows.Forms.Form
 
