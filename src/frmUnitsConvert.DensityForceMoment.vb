@@ -5,8 +5,6 @@ Partial Public Class frmUnitsConvert
 
     Private Sub LoadDensityUnits()
 
-        ' This block has a single Try, so an exception from any row stops the rest of the density
-        ' units from loading. Rows added before it stay in place.
         Try
             ' DropDownList lets the user pick only a loaded unit and never type free text into the
             ' box.
@@ -91,7 +89,7 @@ Partial Public Class frmUnitsConvert
 
     ''' <summary>
     ''' This method builds the force unit box and the report columns. Like the density loader, it
-    ''' appends its columns on every call and stops at the first failing row.
+    ''' appends its columns on every call.
     ''' </summary>
     Private Sub LoadForceUnits()
 
@@ -140,8 +138,7 @@ Partial Public Class frmUnitsConvert
     End Sub
 
     ''' <summary>
-    ''' This method fills the moment units. A failure on any row leaves only the rows added before
-    ''' it.
+    ''' This method fills the moment units.
     ''' </summary>
     Private Sub LoadMomentUnits()
         Try

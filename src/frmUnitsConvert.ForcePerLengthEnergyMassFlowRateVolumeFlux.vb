@@ -1,8 +1,6 @@
 Partial Public Class frmUnitsConvert
     Inherits System.Windows.Forms.Form
 
-#Region " Flow Rate "
-
 #Region " Force Per Length "
 
     ''' <summary>
@@ -215,8 +213,6 @@ Partial Public Class frmUnitsConvert
         End Try
 
     End Sub
-
-#End Region
 
 #Region " Energy "
 
@@ -539,10 +535,6 @@ Partial Public Class frmUnitsConvert
         End Try
 
     End Sub
-
-#End Region
-
-#Region " Windows Form Designer generated code "
 
 #End Region
 

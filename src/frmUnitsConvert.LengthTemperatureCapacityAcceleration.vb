@@ -1,10 +1,6 @@
 Partial Public Class frmUnitsConvert
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Forms Designer generated code "
-
-#End Region
-
 	Private Sub LoadLengthUnits()
 		Try
 			' DropDownList stops free typing, so the combo text can only be one of its list
