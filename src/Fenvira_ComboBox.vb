@@ -12,15 +12,15 @@ Public Class Fenvira_ComboBox
     Inherits System.Windows.Forms.ComboBox
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata per caricare nella ComboBox cartelle e files
-    '   INPUT:  Path (Percorso della cartella di cui leggere cartelle e files)
-    '  OUTPUT:  Booleano che indica se la lettura è andata a buon fine oppure no
+    ' FUNCTION: Loads the folders and files of a folder into the ComboBox
+    '   INPUT:  Path (Path of the folder whose folders and files are read)
+    '  OUTPUT:  Boolean that tells whether the reading succeeded
     ' ********************************************************************************************************************************
     Public Function Fenvira_LoadFoldersAndFiles(ByVal Path As String) As Boolean
         Dim MyStringArray() As String
         Dim Counter As Int32
         Try
-            ' Leggo tutti gli elementi del Path corrente
+            ' Read every entry of the given Path
             MyStringArray = Directory.GetFileSystemEntries(Path)
             Me.Items.Clear()
             ' An empty folder gives UBound -1, so the loop adds nothing.
@@ -36,9 +36,9 @@ Public Class Fenvira_ComboBox
 
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata per aggiungere un elemento alla ComboBox se esso non è già presente 
-    '   INPUT:  Value (Elemento da aggiungere)
-    '  OUTPUT:  Niente
+    ' FUNCTION: Adds an item to the ComboBox if it is not there yet
+    '   INPUT:  Value (Item to add)
+    '  OUTPUT:  Nothing
     ' ********************************************************************************************************************************
     Public Sub Fenvira_AddIfItDoesNotExists(ByVal Value As String)
         ' FindStringExact ignores case, so "abc" is not added when "ABC" is present.
@@ -46,9 +46,9 @@ Public Class Fenvira_ComboBox
     End Sub
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata per caricare un file nella ComboBox 
-    '   INPUT:  FileName (Nome del file da caricare)
-    '  OUTPUT:  Niente
+    ' FUNCTION: Loads a file into the ComboBox
+    '   INPUT:  FileName (Name of the file to load)
+    '  OUTPUT:  Nothing
     ' ********************************************************************************************************************************
     Public Sub Fenvira_LoadFile(ByVal FileName As String)
         Dim FileString As String
@@ -69,9 +69,9 @@ Public Class Fenvira_ComboBox
     End Sub
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata per salvare un file con il contenuto della ComboBox 
-    '   INPUT:  FileName (Nome del file da salvare)
-    '  OUTPUT:  Niente
+    ' FUNCTION: Saves the ComboBox's items to a file
+    '   INPUT:  FileName (Name of the file to save)
+    '  OUTPUT:  Nothing
     ' ********************************************************************************************************************************
     Public Sub Fenvira_SaveFile(ByVal FileName As String)
         Dim I As Int32
@@ -85,9 +85,9 @@ Public Class Fenvira_ComboBox
     End Sub
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata muovere la voce selezionata del menà indietro di una 
-    '   INPUT:  Niente
-    '  OUTPUT:  Niente
+    ' FUNCTION: Moves the selected item back by one
+    '   INPUT:  Nothing
+    '  OUTPUT:  Nothing
     ' ********************************************************************************************************************************
     Public Sub Fenvira_MoveSelectedItemUp()
         Dim BackupPosition As Int32
@@ -107,9 +107,9 @@ Public Class Fenvira_ComboBox
     End Sub
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata muovere la voce selezionata del menà avanti di una 
-    '   INPUT:  Niente
-    '  OUTPUT:  Niente
+    ' FUNCTION: Moves the selected item forward by one
+    '   INPUT:  Nothing
+    '  OUTPUT:  Nothing
     ' ********************************************************************************************************************************
     Public Sub Fenvira_MoveSelectedItemDown()
         Dim BackupPosition As Int32
@@ -127,9 +127,9 @@ Public Class Fenvira_ComboBox
     End Sub
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata muovere la voce selezionata del menà all'inizio del menà 
-    '   INPUT:  Niente
-    '  OUTPUT:  Niente
+    ' FUNCTION: Moves the selected item to the top of the list
+    '   INPUT:  Nothing
+    '  OUTPUT:  Nothing
     ' ********************************************************************************************************************************
     Public Sub Fenvira_MoveSelectedItemFirst()
         Dim BackupPosition As Int32
@@ -144,9 +144,9 @@ Public Class Fenvira_ComboBox
     End Sub
 
     ' ********************************************************************************************************************************
-    ' FUNZIONE: Funzione utilizzata muovere la voce selezionata del menà alla fine del menà 
-    '   INPUT:  Niente
-    '  OUTPUT:  Niente
+    ' FUNCTION: Moves the selected item to the end of the list
+    '   INPUT:  Nothing
+    '  OUTPUT:  Nothing
     ' ********************************************************************************************************************************
     Public Sub Fenvira_MoveSelectedItemLast()
         Dim BackupPosition As Int32

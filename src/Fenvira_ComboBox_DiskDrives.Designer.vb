@@ -2,7 +2,7 @@
 Partial Class Fenvira_ComboBox_DiskDrives
     Inherits System.Windows.Forms.ComboBox
 
-    'Sostituisce Dispose per pulire l'elenco dei componenti .
+    'Overrides Dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             If Not (components Is Nothing) Then
@@ -12,12 +12,12 @@ Partial Class Fenvira_ComboBox_DiskDrives
         MyBase.Dispose(disposing)
     End Sub
 
-    'Requerido por el Diseñador de componentes
+    'Required by the Component Designer
     Private components As System.ComponentModel.IContainer
 
-    'Nota: el Diseñador de componentes requiere el siguiente procedimiento
-    'Se puede modificar usando el Diseñador de componentes.
-    'No lo modifique con el editor de código.
+    'NOTE: The following procedure is required by the Component Designer
+    'It can be modified using the Component Designer.
+    'Do not modify it using the code editor.
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container

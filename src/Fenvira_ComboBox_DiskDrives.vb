@@ -3,7 +3,7 @@ Option Strict On
 
 
 ' ********************************************************************************************************************************************************************************
-' Oggetto Fenvira_ComboBox_DiskDrives creato: 12/02/2001
+' The Fenvira_ComboBox_DiskDrives object is created: 12/02/2001
 ' ********************************************************************************************************************************************************************************
 
 ''' <summary>
@@ -23,7 +23,7 @@ Public Class Fenvira_ComboBox_DiskDrives
     Public Sub New()
         MyBase.New()
 
-        'Chiamata richiesta da Progettazione Windows Form.
+        'This call is required by the Windows Form Designer.
         InitializeComponent()
 
         DropDownStyle = ComboBoxStyle.DropDownList
@@ -57,8 +57,7 @@ Public Class Fenvira_ComboBox_DiskDrives
         If driveName.ToLower = "a:\" Then
             DriveImageIndex = 0
         Else
-            If Microsoft.VisualBasic.Strings.Right(driveName, 1) = "\" Then driveName = Microsoft.VisualBasic.Strings.Left(driveName, Len(driveName) - 1) 'Getting the disk type wants a trimmed
-            'name
+            If Microsoft.VisualBasic.Strings.Right(driveName, 1) = "\" Then driveName = Microsoft.VisualBasic.Strings.Left(driveName, Len(driveName) - 1) 'Getting the disk type wants a trimmed name
             Select Case GetDiskType(driveName)
                 Case Fenvira_Disks.DiskTypesEnumerator.DRIVE_REMOVABLE
                     DriveImageIndex = 0

@@ -97,7 +97,7 @@ Public Class Fenvira_ComboBox_FontsList
 
         Catch ex As Exception
             ' Paint the item at index position of the control in the control's font, or if
-            ' there are no items in the listbox, then paint the Text property of the control 
+            ' there are no items in the combobox, then paint the Text property of the control 
             ' with the control's font
 
             If e.Index <> -1 Then

@@ -6,9 +6,9 @@ Imports System.ComponentModel
 Public Class Fenvira_DateTimePicker
     Inherits System.Windows.Forms.DateTimePicker
 
-#Region " FEATURES DE L'AFFICHAGE EN COURS "
-    '    > Gestion de la couleur de la zone de combo lorsque le controle recoit le focus
-    'Couleur du controle lorsqu'il est actif
+#Region " FOCUS COLOUR FEATURES "
+    '    > Handling of the control's colour when the control gets the focus
+    'Colour of the control while it is active
     <Description("The color to display the control when the user activate it")> _
     <Category("Fenvira Extensions")> _
     Public Property Fenvira_ActiveControlColor() As Color
@@ -21,7 +21,7 @@ Public Class Fenvira_DateTimePicker
         End Set
     End Property
 
-    'Couleur du contrôle lorsqu'il n'est pas actif
+    'Colour of the control while it is not active
     <Description("The color to display the control when the user deactivate it")> _
     <Category("Fenvira Extensions")> _
     Public Property Fenvira_NotActiveControlColor() As Color
@@ -33,7 +33,7 @@ Public Class Fenvira_DateTimePicker
         End Set
     End Property
 
-    'Changer la couleur de la zone de combo lorsque le controle recoit le focus
+    'Changes the control's colour when the control gets the focus
     <Description("If true, the properties Fenvira_ActiveControlColor and Fenvira_NotActiveControlColor are active")> _
     <Category("Fenvira Extensions")> _
     <DefaultValue(True)> _
@@ -69,7 +69,7 @@ Public Class Fenvira_DateTimePicker
     End Sub
 #End Region
 
-#Region " REACTIONS AUX EVÈNEMENTS "
+#Region " EVENT HANDLERS "
     ''' <summary>
     ''' Enter fires when this becomes the form's active control, and Leave when focus moves
     ''' elsewhere. Keyboard and mouse focus both count.

@@ -21,7 +21,7 @@ Public Class Fenvira_FileSystem
     ''' Empty recycle bin.
     ''' </summary>
     ''' <remarks>
-    ''' Empties the recycle bin of all users.
+    ''' Empties the recycle bins of all drives.
     ''' </remarks>
     Public Sub Fenvira_EmptyRecycleBin()
         ' The returned result is discarded, so an already empty bin or a failed call goes

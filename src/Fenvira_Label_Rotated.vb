@@ -7,8 +7,8 @@ Imports System.ComponentModel
 Public Class Fenvira_Label_Rotated
     Inherits System.Windows.Forms.UserControl
 
-#Region " PROPRIETES ET LEURS VARIABLES "
-    ' Angle de rotation du text
+#Region " PROPERTIES AND THEIR VARIABLES "
+    ' Angle of rotation of the text
     <Category("Fenvira_Appearance"), Description("Gets or sets the angle of rotation for the label. Use negative numbers for clockwise rotation."), DefaultValue(0)> Private m_Angle As Single = 0
     ''' <summary>
     ''' Degrees. The paint step rotates by the negated value, so positive angles turn the text
@@ -24,7 +24,7 @@ Public Class Fenvira_Label_Rotated
         End Set
     End Property
 
-    'Text a afficher
+    'Text to display
     <Category("Fenvira_Appearance"), Description("Gets or sets the string of data to be displayed in the label.")> Private m_Text As String = ""
     Public Property Fenvira_Text() As String
         Get
@@ -36,7 +36,7 @@ Public Class Fenvira_Label_Rotated
         End Set
     End Property
 
-    'Alignement horizontal du texte de la Fenvira_Label_Rotatedl
+    'Horizontal alignment of the text of the Fenvira_Label_Rotated
     <Category("Fenvira_Appearance"), Description("Gets or sets the Alignment of the text in the FenviraRotatedLabel."), DefaultValue(StringAlignment.Center)> Private m_Align As StringAlignment = StringAlignment.Center
     Public Property Fenvira_Alignment() As StringAlignment
         Get
@@ -48,7 +48,7 @@ Public Class Fenvira_Label_Rotated
         End Set
     End Property
 
-    'Affiche ou non une bordure
+    'Shows a border or not
     <Category("Fenvira_Appearance"), Description("Gets or sets the visibility of the label's border."), DefaultValue(False)> Private m_Border As Boolean = False
     Public Property Fenvira_Border() As Boolean
         Get
@@ -60,7 +60,7 @@ Public Class Fenvira_Label_Rotated
         End Set
     End Property
 
-    'Coleur de la bordure
+    'Colour of the border
     <Category("Fenvira_Appearance"), Description("Gets or sets the color of the FenviraRotatedLabel's border.")> Private m_BorderColor As Color = SystemColors.ControlText
     Public Property Fenvira_BorderColor() As Color
         Get
@@ -72,7 +72,7 @@ Public Class Fenvira_Label_Rotated
         End Set
     End Property
 
-    'Couleur du text
+    'Colour of the text
     <Category("Fenvira_Appearance"), Description("Gets or sets the color of the FenviraRotatedLabel's text.")> Private m_TextColor As Color = SystemColors.ControlText
     Public Property Fenvira_TextColor() As Color
         Get

@@ -8,9 +8,9 @@ Imports System.ComponentModel
 Public Class Fenvira_ListView
     Inherits System.Windows.Forms.ListView
 
-#Region " FEATURES DE L'AFFICHAGE EN COURS "
-    '    > Gestion de la couleur de la zone de combo lorsque le controle recoit le focus
-    'Couleur du controle lorsqu'il est actif
+#Region " FOCUS COLOUR FEATURES "
+    '    > Handling of the control's colour when the control gets the focus
+    'Colour of the control while it is active
     <Description("The color to display the control when the user activate it")> _
     <Category("Fenvira Extensions")> _
     Public Property Fenvira_ActiveControlColor() As Color
@@ -22,7 +22,7 @@ Public Class Fenvira_ListView
         End Set
     End Property
 
-    'Couleur du contrôle lorsqu'il n'est pas actif
+    'Colour of the control while it is not active
     <Description("The color to display the control when the user deactivate it")> _
     <Category("Fenvira Extensions")> _
     Public Property Fenvira_NotActiveControlColor() As Color
@@ -34,7 +34,7 @@ Public Class Fenvira_ListView
         End Set
     End Property
 
-    'Changer la couleur de la zone de combo lorsque le controle recoit le focus
+    'Changes the control's colour when the control gets the focus
     <Description("If true, the properties Fenvira_ActiveControlColor and Fenvira_NotActiveControlColor are active")> _
     <Category("Fenvira Extensions")> _
     <DefaultValue(True)> _
@@ -69,8 +69,8 @@ Public Class Fenvira_ListView
     End Sub
 #End Region
 
-#Region " AFFICHAGE DES FICHIERS D'UN COMPOSANT ET DE LEURS ICONES "
-    'Largeur de la première colone de la liste : le nom des fichiers...
+#Region " LISTING A FOLDER'S FILES AND THEIR ICONS "
+    'Width of the list's first column: the file names...
     Dim m_NameColumnWidth As Integer = 200
     ''' <summary>
     ''' The column settings are read only by Fenvira_LoadFiles, so a change shows at the next load.
@@ -84,7 +84,7 @@ Public Class Fenvira_ListView
         End Set
     End Property
 
-    'Nom de la première colone de la liste : le nom des fichiers...
+    'Title of the list's first column: the file names...
     Dim m_NameColumnText As String = "Name"
     Public Property Fenvira_LoadFiles_FilesList_NameColumnText() As String
         Get
@@ -95,7 +95,7 @@ Public Class Fenvira_ListView
         End Set
     End Property
 
-    'Largeur de la seconde colone de la liste : la taille des fichiers...
+    'Width of the list's second column: the file sizes...
     Dim m_SizeColumnWidth As Integer = 60
     Public Property Fenvira_LoadFiles_FilesList_SizeColumnWidth() As Integer
         Get
@@ -106,7 +106,7 @@ Public Class Fenvira_ListView
         End Set
     End Property
 
-    'Nom de la seconde colone de la liste : la taille des fichiers...
+    'Title of the list's second column: the file sizes...
     Dim m_SizeColumnText As String = "Size"
     Public Property Fenvira_LoadFiles_FilesList_SizeColumnText() As String
         Get
@@ -117,7 +117,7 @@ Public Class Fenvira_ListView
         End Set
     End Property
 
-    'Largeur de la troisième colone de la liste : la date de modification des fichiers...
+    'Width of the list's third column: the files' modification dates...
     Dim m_ModifiedColumnWidth As Integer = 100
     Public Property Fenvira_LoadFiles_FilesList_ModifiedColumnWidth() As Integer
         Get
@@ -128,7 +128,7 @@ Public Class Fenvira_ListView
         End Set
     End Property
 
-    'Nom de la troisième colone de la liste : la date de modification des fichiers...
+    'Title of the list's third column: the files' modification dates...
     Dim m_ModifiedColumnText As String = "Modified"
     Public Property Fenvira_LoadFiles_FilesList_ModifiedColumnText() As String
         Get
@@ -200,18 +200,18 @@ Public Class Fenvira_ListView
     ''' leaves the columns and no items.
     ''' </summary>
     Public Sub Fenvira_LoadFiles(ByVal ThePath As String)
-        'Affiche les fichiers contenus dans un dossier et leurs icones
+        'Shows the files of a folder and their icons
 
-        'Clears the listFenviraView's contents
+        'Clears the ListView's contents
         Me.Items.Clear()
         ' Columns are recreated so the three column properties apply on every load.
         Me.Columns.Clear()
 
-        'Nom de la première colone de la liste : le nom des fichiers...
+        'Title of the list's first column: the file names...
         Me.Columns.Add(m_NameColumnText, m_NameColumnWidth, HorizontalAlignment.Left)
-        'Nom de la Deuxième colone de la liste : la taille des fichiers...
+        'Title of the list's second column: the file sizes...
         Me.Columns.Add(m_SizeColumnText, m_SizeColumnWidth, HorizontalAlignment.Left)
-        'Nom de la Troisième colone de la liste : la date de modification des fichiers...
+        'Title of the list's third column: the files' modification dates...
         Me.Columns.Add(m_ModifiedColumnText, m_ModifiedColumnWidth, HorizontalAlignment.Left)
 
         'The next lines of code will make the ListView use the System Image List 
@@ -267,7 +267,7 @@ Public Class Fenvira_ListView
     End Sub
 #End Region
 
-#Region " REACTIONS AUX EVÈNEMENTS "
+#Region " EVENT HANDLERS "
     ''' <summary>
     ''' Enter and Leave follow the form's active control, from keyboard or mouse alike.
     ''' </summary>

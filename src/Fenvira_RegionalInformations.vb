@@ -74,8 +74,8 @@ Public Class Fenvira_RegionalInformations
     Public Const LOCALE_SENGCOUNTRY As Integer = &H1002              '// English name of country
     Public Const LOCALE_SABBREVCTRYNAME As Integer = &H7             '// abbreviated country name
 
-    Public Const LOCALE_SISO639LANGNAME As Integer = &H59            '// 3 letter iso language name
-    Public Const LOCALE_SISO3166CTRYNAME As Integer = &H5A           '// 3 letter iso country name
+    Public Const LOCALE_SISO639LANGNAME As Integer = &H59            '// 2 letter iso language name
+    Public Const LOCALE_SISO3166CTRYNAME As Integer = &H5A           '// 2 letter iso country name
 
     ''' <summary>
     ''' Locale ID for the current user's default locale, usable in place of a language ID taken

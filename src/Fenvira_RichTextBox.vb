@@ -188,7 +188,7 @@ Public Class Fenvira_RichTextBox
     End Sub
 
     '-------------------------------------------------------------
-    ' ----- Mesma coisa que BackColor[RECOMENDED] -----
+    ' ----- Same as BackColor [RECOMMENDED] -----
     '-------------------------------------------------------------
 
     Public Sub Fenvira_SelectionBackColor(ByVal BackColor As Drawing.Color)
@@ -210,7 +210,7 @@ Public Class Fenvira_RichTextBox
 
         If Me.SelectedText Is Nothing Then Exit Sub
 
-        'guarda no string somente as coisas até {tListaDeCores}}
+        'keep in the string only what comes up to the font table's }}
         newstrRTFBuilder = New System.Text.StringBuilder
         origstrRTF = Me.SelectedRtf
         n = 0
@@ -219,19 +219,19 @@ Public Class Fenvira_RichTextBox
         newstrRTFBuilder.Append(Mid(origstrRTF, 1, j + 1))
         k = InStr(j, origstrRTF, "{\colortbl")
         If k = 0 Then
-            'Nao existe tabela de cores, cria
+            'There is no colour table, so create one
             newstrRTFBuilder.Append("{\colortbl ;")
             ' With no colour table one is started with the empty auto entry, so the new colour
             ' takes index 1.
             i = j
             n = 1
         Else
-            'Pega a tabela de cores
+            'Take the colour table
             i = InStr(k, origstrRTF, "}")
             ' i stops just before the colour table's closing brace, so that brace is not copied.
             i = i - 1
             hlstr = Mid(origstrRTF, j + 2, i - j - 1)
-            'Ve quantas cores existem
+            'Count the colours there are
             For j = 1 To hlstr.Length
                 ' Each entry ends in ";", so the count is the index the new colour gets. Example:
                 ' "{\colortbl ;\red255\green0\blue0;}" holds two semicolons, so the new colour is
@@ -240,53 +240,53 @@ Public Class Fenvira_RichTextBox
             Next
             newstrRTFBuilder.Append(hlstr)
         End If
-        'Adiciona a cor desejada a tabela de cores
+        'Add the wanted colour to the colour table
         newstrRTFBuilder.Append("\red" & Trim(BackColor.R.ToString))
         newstrRTFBuilder.Append("\green" & Trim(BackColor.G.ToString))
         newstrRTFBuilder.Append("\blue" & Trim(BackColor.B.ToString))
         newstrRTFBuilder.Append(";")
         newstrRTFBuilder.Append("}")
 
-        'Coloca a cor na string
+        'Put the colour in the string
         newstrRTFBuilder.Append("\highlight" & Trim(n.ToString))
 
-        '-- Pega o que existe depois da tabela de cores
-        'guarda no string o que existir a seguir
+        '-- Take what comes after the colour table
+        'keep in the string whatever follows
         newstr = Mid(origstrRTF, i + 2, origstrRTF.Length - i - 1)
 
-        '--- Agora retira toda a informação de cores colocada no string anterior
+        '--- Now remove all the colour information from the rest of the string
         m = 1
         ' newstr starts after the colour table's closing brace. The loop copies it while dropping
         ' each "\highlight" word and its number.
         Do While True
             k = InStr(m, newstr, "\highlight")
             If k = 0 Then
-                'Deu a volta em tudo
+                'Went through it all
                 newstrRTFBuilder.Append(Mid(newstr, m, newstr.Length - m))
                 Exit Do
             End If
-            'Sai do loop para prosseguir
+            'Skip past the \highlight word
             hl = k + 9
-            'Vai até o primeiro espaço
+            'Go on to the first space
             Do
                 ' hl starts on the final "t" of "\highlight". At least one following character is
                 ' skipped as a digit, then the remaining digits, and a trailing space is taken
                 ' too. Example: "\highlight2 abc" keeps only "abc".
                 hl = hl + 1
                 If Mid(newstr, hl + 1, 1) = " " Then
-                    'Retira o espaço do highlight
+                    'Drop the space after the highlight number
                     hl = hl + 1
                     Exit Do
                 End If
             Loop While InStr(1, "0123456789", Mid(newstr, hl + 1, 1)) <> 0
-            'copia o codigo selecionado
+            'copy the selected code
             newstrRTFBuilder.Append(Mid(newstr, m, k - m))
-            'Seta m para o final
+            'Set m past the end of the word
             m = hl + 1
         Loop
         newstrRTF = newstrRTFBuilder.ToString
 
-        'Coloca tudo no rtb
+        'Put it all into the rich text box
         Me.SelectedRtf = newstrRTF
 
     End Sub
@@ -329,7 +329,7 @@ Public Class Fenvira_RichTextBox
     End Sub
 
     '-----------------------------------------------------------------------
-    ' ----- Backcolor with an is control active -----
+    ' ----- Backcolor while the control is active -----
     '------------------------------------------------------------------------
     <Category("Fenvira Extensions"), _
     Description("The color to display the control when the user activate it")> _

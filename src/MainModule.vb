@@ -52,7 +52,7 @@ Module MainModule
 
     Public Const MAX_PATH As Integer = 260
 
-#Region " User Structs - SHFILEINFO & OSVERSIONINFO"
+#Region " User Structs "
 
     ''' <summary>
     ''' Field order and the fixed string sizes form the native layout that SHGetFileInfo writes
@@ -592,7 +592,7 @@ Module MainModule
     Public Const SHGFI_LARGEICON As Integer = &H0
 
     '==================================================
-    'BEGIN ShellBindRecycleBin Constants
+    'BEGIN SHEmptyRecycleBin Constants
     '==================================================
     Public Const SHERB_NOCONFIRMATION As Integer = &H1
     Public Const SHERB_NOPROGRESSUI As Integer = &H2

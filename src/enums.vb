@@ -1,4 +1,4 @@
-#Region "Drag and drop enumerations"
+#Region "Sokoban enumerations"
 '' <summary>
 '' The different item types
 '' </summary>

@@ -14,8 +14,8 @@ Partial Public Class frmEnglishGreekDictionary
     Friend WithEvents btnFindTranslation As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Two-dimensional table of English words and their Greek equivalents; it stays Nothing until
-    ''' something assigns it.
+    ''' Two-dimensional table of English words and their Greek equivalents, filled from
+    ''' EnglishGreekDictionary.txt when the form loads.
     ''' </summary>
     Private EngGreDict(,) As String
 

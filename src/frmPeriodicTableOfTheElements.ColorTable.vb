@@ -3,7 +3,7 @@ Partial Public Class frmPeriodicTableOfTheElements
 
 #Region " PeriodicTable "
     ''' <summary>
-    ''' This control the colors for the buttons and labels
+    ''' Colours the element buttons for the chosen mode and threshold.
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub PT_ColorTable()

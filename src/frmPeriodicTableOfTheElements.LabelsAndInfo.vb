@@ -5,7 +5,7 @@ Partial Public Class frmPeriodicTableOfTheElements
     ''' Filters keystrokes for any amount-style entry. An empty Case lets the key through; only Case
     ''' Else sets e.Handled, which stops the character from reaching the box.
     ''' </summary>
-    Private Sub PT_txtScroll_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PT_txtScroll.KeyPress '用于任何相关的输入，如金额，重量......
+    Private Sub PT_txtScroll_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PT_txtScroll.KeyPress 'for any such entry, like amounts and weights
         Try
             ' Asc gives the character code. For example, typing "5" gives 53, which falls in 48 To
             ' 57 and is accepted, while "a" gives 97 and is eaten.
@@ -18,10 +18,10 @@ Partial Public Class frmPeriodicTableOfTheElements
                 Case 46
                 ' 94 is the caret "^", which is allowed so an exponent can be typed.
                 Case 94
-                Case 48 To 57     '0到9，具体的范围因情况而定
+                Case 48 To 57     '0 to 9; the exact range depends on the case
                 Case Else
                     ' Every other key, including letters, spaces, minus and comma, is discarded.
-                    e.Handled = True        '吃掉不需要的键    
+                    e.Handled = True        'eat the keys that are not wanted
             End Select
         Catch ex As Exception
             Call HandleException(ex)
