@@ -66,7 +66,7 @@ Public Class Fenvira_ListBox_Thumbnail
             storeY += destImage.Height / 2 - newImage.Height / 2
             storeX += destImage.Width / 2 - newImage.Width / 2
             sourceImage.GetThumbnailImage(Imwdt, Imhgt, AddressOf CallbackAbort, System.IntPtr.Zero).Dispose()
-            g.DrawImage(sourceImage, storeX, storeY - 0, Imwdt, Imhgt)
+            g.DrawImage(sourceImage, storeX, storeY, Imwdt, Imhgt)
             e.Graphics.DrawImage(destImage, e.Bounds.Left, e.Bounds.Top)
             ' This runs for every visible row on each repaint, so everything created for the row
             ' is released before returning.
