@@ -101,9 +101,9 @@ Public Class Fenvira_Graphics
                         r = System.Runtime.InteropServices.Marshal.ReadByte(Scan0, bytePosition + 2)
 
                         ' Offset 2 is red in GDI+ order; the weights 0.299, 0.587 and 0.114 fall
-                        ' on red, green and blue. They sum to 1, so the
-                        ' result fits in a byte. Example: red 200, green 100 and blue 50 give 59.8
-                        ' + 58.7 + 5.7 = 124.2, stored as 124.
+                        ' on red, green and blue. They sum to 1, so the result fits in a byte.
+                        ' Example: red 200, green 100 and blue 50 give 59.8 + 58.7 + 5.7 = 124.2,
+                        ' stored as 124.
                         Dim a As Byte = CByte((0.299 * r + 0.587 * g + 0.114 * b))
 
                         System.Runtime.InteropServices.Marshal.WriteByte(Scan0, bytePosition, a)
